@@ -1,0 +1,5 @@
+Partial Class Createfromcard
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Createfromcard
+    Inherits System.Windows.Forms.Form
+
+End Class
