@@ -1303,4 +1303,36 @@ Partial Public Class Form2
 
     End Sub
 
+    ''' <summary>
+    ''' Computer substitutions for the visitors: each injured starter on rows 1 to 10 (name marked
+    ''' "-", not sent off) is replaced by the first name of vsubranking's list for his position,
+    ''' through vsubbutton_Click as a human's swap would be, while substitutions remain.
+    ''' </summary>
+    Public Sub vautosub()
+        For row As Integer = 1 To 10
+            If time.Text = "FT" Or time.Text = "PK" Or vsubstitutes.Text = "Substitutions remaining: 0" Then Exit For
+            Dim card As String = Visitorstarters.Item(3, row).Value
+            If Visitorstarters.Item(1, row).Value.StartsWith("-") And card <> "R" And card <> "YR" Then
+                vsubranking()
+                Dim incoming As String = "-"
+                Select Case Visitorstarters.Item(0, row).Value
+                    Case "DEF" : incoming = VDEF1
+                    Case "MID", "M-D", "M-F" : incoming = VMID1
+                    Case "FWD" : incoming = VFWD1
+                End Select
+                If incoming <> "-" Then
+                    For benchrow As Integer = 0 To 4
+                        If Visitorbench.Item(1, benchrow).Value = incoming Then
+                            Visitorstarters.CurrentCell = Visitorstarters.Item(1, row)
+                            Visitorbench.CurrentCell = Visitorbench.Item(1, benchrow)
+                            vsubbutton_Click(Nothing, Nothing)
+                            Exit For
+                        End If
+                    Next
+                End If
+            End If
+        Next
+        ' Callers disable NEXT before the call; a human side's pending shot keeps it off.
+        If time.Text <> "FT" And Not shootv.Visible And Not shooth.Visible Then NEXTBUTTON.Enabled = True
+    End Sub
 End Class

@@ -1181,4 +1181,37 @@ Partial Public Class Form2
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Computer substitutions for the home side: each injured starter on rows 1 to 10 (name marked
+    ''' "-", not sent off) is replaced by the first name of hsubranking's list for his position,
+    ''' through hsubbutton_Click as a human's swap would be, while substitutions remain.
+    ''' </summary>
+    Public Sub hautosub()
+        For row As Integer = 1 To 10
+            If time.Text = "FT" Or time.Text = "PK" Or hsubstitutes.Text = "Substitutions remaining: 0" Then Exit For
+            Dim card As String = homestarters.Item(3, row).Value
+            If homestarters.Item(1, row).Value.StartsWith("-") And card <> "R" And card <> "YR" Then
+                hsubranking()
+                Dim incoming As String = "-"
+                Select Case homestarters.Item(0, row).Value
+                    Case "DEF" : incoming = HDEF1
+                    Case "MID", "M-D", "M-F" : incoming = HMID1
+                    Case "FWD" : incoming = HFWD1
+                End Select
+                If incoming <> "-" Then
+                    For benchrow As Integer = 0 To 4
+                        If homebench.Item(1, benchrow).Value = incoming Then
+                            homestarters.CurrentCell = homestarters.Item(1, row)
+                            homebench.CurrentCell = homebench.Item(1, benchrow)
+                            hsubbutton_Click(Nothing, Nothing)
+                            Exit For
+                        End If
+                    Next
+                End If
+            End If
+        Next
+        ' Callers disable NEXT before the call; a human side's pending shot keeps it off.
+        If time.Text <> "FT" And Not shootv.Visible And Not shooth.Visible Then NEXTBUTTON.Enabled = True
+    End Sub
 End Class

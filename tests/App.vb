@@ -1,0 +1,101 @@
+Imports System.IO
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program once through its own start (the application framework, Intro as main form)
+''' on one UI thread, and runs each test's steps on that thread, where the default instances live.
+''' </summary>
+Public Module App
+    Private mainForm As Form
+
+    Public ReadOnly Property Data(name As String) As String
+        Get
+            Return Path.Combine(Path.GetDirectoryName(GetType(App).Assembly.Location), "data", name)
+        End Get
+    End Property
+
+    ''' <summary>Runs steps on the program's UI thread and hands back what they throw.</summary>
+    Public Sub Run(steps As Action)
+        If mainForm Is Nothing Then Start()
+        Dim failure As Exception = Nothing
+        mainForm.Invoke(New MethodInvoker(Sub()
+                                              Try
+                                                  steps()
+                                              Catch ex As Exception
+                                                  failure = ex
+                                              End Try
+                                          End Sub))
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    Private Sub Start()
+        Dim ui As New Thread(Sub() GoalProSoccer.My.MyApplication.Main(New String() {}))
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        For i = 1 To 300
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If TypeOf f Is GoalProSoccer.Intro AndAlso f.IsHandleCreated Then mainForm = f
+            Next
+            If mainForm IsNot Nothing Then Exit For
+            Thread.Sleep(100)
+        Next
+        If mainForm Is Nothing Then Throw New TimeoutException("Intro did not open")
+    End Sub
+
+    ''' <summary>The program's default instance of Intro, read on the UI thread.</summary>
+    Public ReadOnly Property Intro As GoalProSoccer.Intro
+        Get
+            Return GoalProSoccer.My.MyProject.Forms.Intro
+        End Get
+    End Property
+
+    Public Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().LastOrDefault()
+    End Function
+
+    ''' <summary>
+    ''' Answers the next modal dialog from a timer started before the click that opens it: a file
+    ''' dialog gets the path in its file name box and its Open or Save button pressed; any other
+    ''' modal form (a message box) has its text kept in Answered and is closed.
+    ''' </summary>
+    Public Sub AnswerNextDialog(Optional filePath As String = Nothing)
+        Dim tick As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tick.Tick, Sub()
+                                  Dim dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+                                  If dialog Is Nothing Then Return
+                                  tick.Stop()
+                                  Dim all = Descendants(dialog).ToList()
+                                  Dim nameBox = all.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                  If filePath IsNot Nothing AndAlso nameBox IsNot Nothing Then
+                                      nameBox.Text = filePath
+                                      all.OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+                                  Else
+                                      Answered = dialog.Text & ": " & String.Join(" ", all.Select(Function(c) c.Text))
+                                      dialog.Close()
+                                  End If
+                              End Sub
+        tick.Start()
+    End Sub
+
+    Public Answered As String = ""
+
+    Private Iterator Function Descendants(parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each d In Descendants(c)
+                Yield d
+            Next
+        Next
+    End Function
+
+    ''' <summary>Loads both team files through Intro's Load buttons, as a user would.</summary>
+    Public Sub LoadTeams(visitorFile As String, homeFile As String)
+        AnswerNextDialog(visitorFile)
+        Intro.Button2.PerformClick()
+        AnswerNextDialog(homeFile)
+        Intro.Button1.PerformClick()
+    End Sub
+End Module
