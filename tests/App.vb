@@ -99,3 +99,39 @@ Public Module App
         Intro.Button1.PerformClick()
     End Sub
 End Module
+
+''' <summary>Starts matches from Intro and plays them on Form2 as a user would.</summary>
+Public Module Match
+
+    ''' <summary>Loads both teams, sets who controls each side, and presses ADVANCE TO GAME.</summary>
+    Public Function Start(visitorCpu As Boolean, homeCpu As Boolean) As GoalProSoccer.Form2
+        GoalProSoccer.Module1.speeed = 0
+        App.LoadTeams(App.Data("visitor.gps"), App.Data("home.gps"))
+        App.Intro.vcontrol.SelectedIndex = If(visitorCpu, 1, 0)
+        App.Intro.hcontrol.SelectedIndex = If(homeCpu, 1, 0)
+        App.Intro.Button3.PerformClick()
+        Return App.OpenForm(Of GoalProSoccer.Form2)()
+    End Function
+
+    ''' <summary>Answers a shoot button when one shows, else presses NEXT, until the clock reads FT.</summary>
+    Public Sub PlayToFullTime(game As GoalProSoccer.Form2)
+        For clicks = 1 To 3000
+            If game.time.Text = "FT" Then Return
+            If game.shootv.Visible Then
+                game.shootv.PerformClick()
+            ElseIf game.shooth.Visible Then
+                game.shooth.PerformClick()
+            ElseIf game.NEXTBUTTON.Enabled Then
+                game.NEXTBUTTON.PerformClick()
+            Else
+                Throw New Xunit.Sdk.XunitException("NEXT left disabled at " & game.time.Text & ": " & game.pbp.Text)
+            End If
+        Next
+        Throw New Xunit.Sdk.XunitException("no full time after 3000 clicks")
+    End Sub
+
+    ''' <summary>MENU: back to Intro, as a user ends a match.</summary>
+    Public Sub Leave(game As GoalProSoccer.Form2)
+        game.Button2.PerformClick()
+    End Sub
+End Module
