@@ -9,7 +9,7 @@ Partial Public Class Form2
     ''' side, and the match summary. Before reading, it writes a space into empty card cells of the
     ''' four player grids.
     ''' </summary>
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
 
         Dim D1 As New SaveFileDialog
         ' The suggested file name is vraw(3) and its score, then hraw(3) and its score, visitor

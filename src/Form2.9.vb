@@ -11,7 +11,9 @@ Partial Public Class Form2
         ' The rating depends only on the second letter minus the first: 0 or -1 gives 3, 1 or 2
         ' gives 4, 3 or 4 gives 5, 5 gives 6, 6 gives 7, -2 or -3 gives 2, -4 gives 1, and -5 or
         ' -6 gives 0. For example, "AD" is 3 minus 0, which is 3, so it rates 5. Any other string,
-        ' including lowercase or empty, falls through to 3.
+        ' including lowercase or empty, falls through to 3. The hosts' pair is their home defence
+        ' letter and the visitors' road offence letter.
+        hdefensecheck = hraw(17) & vraw(16)
         If hdefensecheck = "FA" Or hdefensecheck = "GA" Or hdefensecheck = "GB" Then
             hdefense = 0
         ElseIf hdefensecheck = "AB" Or hdefensecheck = "AC" Or hdefensecheck = "BC" Or hdefensecheck = "BD" Or hdefensecheck = "CD" Or hdefensecheck = "CE" Or hdefensecheck = "DE" Or hdefensecheck = "DF" Or hdefensecheck = "EF" Or hdefensecheck = "EG" Or hdefensecheck = "FG" Then
