@@ -791,4 +791,153 @@ Partial Public Class Createfromcard
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Lays the screen out for the mode in edittype: "CARD" (ratings from the combo boxes), "STAT"
+    ''' (ratings from season statistics) or "EDIT" (the card layout filled from craw, the fields of
+    ''' the team file chosen with Intro's TEAM EDITOR).
+    ''' </summary>
+    Private Sub Createfromcard_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The statistics note belongs to STAT mode only.
+        Label7.Visible = (edittype = "STAT")
+        If edittype = "STAT" Then
+            ' The statistics boxes the designer hides take the place of the rating combos and the
+            ' offence and defence letters, which SAVE does not read in this mode.
+            For Each k As Integer In New Integer() {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 16}
+                Controls("player" & k & "gp").Visible = True
+                Controls("player" & k & "g").Visible = True
+            Next
+            For Each statcontrol As Control In New Control() {gk0rat, gk1rat, uppergpg, lowergpg, homegoalgame, homeallowedgame, roadgoalsgame, roadallowedgame, HSG, HAG, RSG, RAG}
+                statcontrol.Visible = True
+            Next
+            For k As Integer = 0 To 16
+                Controls("player" & k & "rat").Visible = False
+            Next
+            For Each cardcontrol As Control In New Control() {upperrat, lowerrat, HOFF, HDEF, ROFF, RDEF, homeoffense, homedefense, roadoffense, roaddefense, Label23}
+                cardcontrol.Visible = False
+            Next
+        ElseIf edittype = "EDIT" Then
+            ' The fields sit where SAVE's card writer puts them, so saving writes the same file
+            ' back.
+            Teamname1.Text = craw(0)
+            Teamname2.Text = craw(1)
+            teamabb.Text = craw(3)
+            stadium.Text = craw(5)
+            namebackR.Text = craw(6)
+            namebackG.Text = craw(7)
+            namebackB.Text = craw(8)
+            nameforeR.Text = craw(9)
+            nameforeG.Text = craw(10)
+            nameforeB.Text = craw(11)
+            league.Text = craw(12)
+            country.Text = craw(13)
+            leaguelevel.SelectedItem = craw(14)
+            HOFF.SelectedItem = craw(15)
+            ROFF.SelectedItem = craw(16)
+            HDEF.SelectedItem = craw(17)
+            RDEF.SelectedItem = craw(18)
+            player0.Text = craw(20)
+            player0rat.SelectedItem = craw(21)
+            ' Players 1 to 14 take three fields each from field 22: position, name, rating.
+            For k As Integer = 1 To 14
+                CType(Controls("player" & k & "pos"), ComboBox).SelectedItem = craw(19 + 3 * k)
+                Controls("player" & k).Text = craw(20 + 3 * k)
+                CType(Controls("player" & k & "rat"), ComboBox).SelectedItem = craw(21 + 3 * k)
+            Next
+            player16pos.SelectedItem = craw(64)
+            player16.Text = craw(65)
+            player16rat.SelectedItem = craw(66)
+            player15.Text = craw(68)
+            player15rat.SelectedItem = craw(69)
+            homename.ForeColor = Color.FromArgb(craw(9), craw(10), craw(11))
+            homename.BackColor = Color.FromArgb(craw(6), craw(7), craw(8))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' End stops the program at once, like Intro's EXIT.
+    ''' </summary>
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        End
+    End Sub
+
+    ''' <summary>
+    ''' Back to Intro; Hide keeps this form undisposed, as Form6's back button does.
+    ''' </summary>
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Intro.Show()
+        Me.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' The chosen text colour goes into the R, G and B boxes that SAVE writes, and into the preview.
+    ''' </summary>
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If ColorDialog1.ShowDialog() = DialogResult.OK Then
+            nameforeR.Text = ColorDialog1.Color.R
+            nameforeG.Text = ColorDialog1.Color.G
+            nameforeB.Text = ColorDialog1.Color.B
+            homename.ForeColor = ColorDialog1.Color
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The background counterpart of Button2_Click.
+    ''' </summary>
+    Private Sub namebackchange_Click(sender As Object, e As EventArgs) Handles namebackchange.Click
+        If ColorDialog2.ShowDialog() = DialogResult.OK Then
+            namebackR.Text = ColorDialog2.Color.R
+            namebackG.Text = ColorDialog2.Color.G
+            namebackB.Text = ColorDialog2.Color.B
+            homename.BackColor = ColorDialog2.Color
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Says what the chosen league level means: 1 is the top division of a country, and each
+    ''' number is one division lower.
+    ''' </summary>
+    Private Sub leaguelevel_SelectedIndexChanged(sender As Object, e As EventArgs) Handles leaguelevel.SelectedIndexChanged
+        Select Case leaguelevel.SelectedIndex
+            Case 0
+                levelinfo.Text = "Level 1: the top division of the team's country."
+            Case 1
+                levelinfo.Text = "Level 2: the second division, one below the top."
+            Case 2
+                levelinfo.Text = "Level 3: the third division, two below the top."
+            Case 3
+                levelinfo.Text = "Level 4: the fourth division, three below the top."
+            Case 4
+                levelinfo.Text = "Level 5: the fifth division, four below the top."
+            Case 5
+                levelinfo.Text = "Level 6: the sixth division, five below the top."
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Only digits 0-9 (codes 48-57) and backspace (code 8) pass, as in Intro's score boxes, so
+    ''' SAVE's CInt can read the colour, games and goals boxes.
+    ''' </summary>
+    Private Sub nameforeR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles nameforeR.KeyPress, nameforeG.KeyPress, nameforeB.KeyPress, namebackR.KeyPress, namebackG.KeyPress, namebackB.KeyPress,
+        player1gp.KeyPress, player2gp.KeyPress, player3gp.KeyPress, player4gp.KeyPress, player5gp.KeyPress, player6gp.KeyPress, player7gp.KeyPress, player8gp.KeyPress, player9gp.KeyPress, player10gp.KeyPress, player16gp.KeyPress,
+        player1g.KeyPress, player2g.KeyPress, player3g.KeyPress, player4g.KeyPress, player5g.KeyPress, player6g.KeyPress, player7g.KeyPress, player8g.KeyPress, player9g.KeyPress, player10g.KeyPress, player16g.KeyPress
+        If Asc(e.KeyChar) <> 8 Then
+            If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
+                e.KeyChar = ChrW(0)
+                e.Handled = True
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A comma would split the team file's fields, so the name boxes refuse it.
+    ''' </summary>
+    Private Sub Teamname1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Teamname1.KeyPress, Teamname2.KeyPress, teamabb.KeyPress,
+        player0.KeyPress, player1.KeyPress, player2.KeyPress, player3.KeyPress, player4.KeyPress, player5.KeyPress, player6.KeyPress, player7.KeyPress, player8.KeyPress,
+        player9.KeyPress, player10.KeyPress, player11.KeyPress, player12.KeyPress, player13.KeyPress, player14.KeyPress, player15.KeyPress, player16.KeyPress
+        If e.KeyChar = ","c Then
+            e.KeyChar = ChrW(0)
+            e.Handled = True
+        End If
+    End Sub
 End Class

@@ -53,13 +53,13 @@ Public Module App
     End Property
 
     Public Function OpenForm(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().LastOrDefault()
+        Return Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) f.Visible)
     End Function
 
     ''' <summary>
     ''' Answers the next modal dialog from a timer started before the click that opens it: a file
     ''' dialog gets the path in its file name box and its Open or Save button pressed; any other
-    ''' modal form (a message box) has its text kept in Answered and is closed.
+    ''' modal form (a message box) has its title and text kept in Answered and is closed.
     ''' </summary>
     Public Sub AnswerNextDialog(Optional filePath As String = Nothing)
         Dim tick As New Windows.Forms.Timer With {.Interval = 100}
@@ -73,7 +73,9 @@ Public Module App
                                       nameBox.Text = filePath
                                       all.OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
                                   Else
-                                      Answered = dialog.Text & ": " & String.Join(" ", all.Select(Function(c) c.Text))
+                                      ' A message box keeps its text in a private field, not in a control.
+                                      Answered = dialog.Text & ": " & String.Join(" ", dialog.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                          Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(dialog)))
                                       dialog.Close()
                                   End If
                               End Sub
