@@ -35,14 +35,16 @@ Public Module App
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
         ui.Start()
+        Dim intro As Form = Nothing
         For i = 1 To 300
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                If TypeOf f Is GoalProSoccer.Intro AndAlso f.IsHandleCreated Then mainForm = f
-            Next
-            If mainForm IsNot Nothing Then Exit For
+            intro = Application.OpenForms.Cast(Of Form).ToArray().FirstOrDefault(Function(f) TypeOf f Is GoalProSoccer.Intro AndAlso f.IsHandleCreated)
+            ' Ready once shown with its buttons, so that a click in the first test is not lost.
+            If intro IsNot Nothing AndAlso CBool(intro.Invoke(New Func(Of Boolean)(Function() intro.Visible AndAlso CType(intro, GoalProSoccer.Intro).Button8.CanSelect))) Then Exit For
+            intro = Nothing
             Thread.Sleep(100)
         Next
-        If mainForm Is Nothing Then Throw New TimeoutException("Intro did not open")
+        If intro Is Nothing Then Throw New TimeoutException("Intro did not open")
+        mainForm = intro
     End Sub
 
     ''' <summary>The program's default instance of Intro, read on the UI thread.</summary>
@@ -52,14 +54,22 @@ Public Module App
         End Get
     End Property
 
+    ''' <summary>The newest shown form of a type, given a moment to appear.</summary>
     Public Function OpenForm(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) f.Visible)
+        For i = 1 To 100
+            Dim shown = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(f) f.Visible)
+            If shown IsNot Nothing Then Return shown
+            Application.DoEvents()
+            Thread.Sleep(50)
+        Next
+        Return Nothing
     End Function
 
     ''' <summary>
     ''' Answers the next modal dialog from a timer started before the click that opens it: a file
     ''' dialog gets the path in its file name box and its Open or Save button pressed; any other
-    ''' modal form (a message box) has its title and text kept in Answered and is closed.
+    ''' modal form (a message box, a colour dialog) has its title and text kept in Answered and its
+    ''' OK button pressed.
     ''' </summary>
     Public Sub AnswerNextDialog(Optional filePath As String = Nothing)
         Dim tick As New Windows.Forms.Timer With {.Interval = 100}
@@ -76,7 +86,8 @@ Public Module App
                                       ' A message box keeps its text in a private field, not in a control.
                                       Answered = dialog.Text & ": " & String.Join(" ", dialog.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                                           Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(dialog)))
-                                      dialog.Close()
+                                      Dim okButton = all.OfType(Of Button).FirstOrDefault(Function(b) b.Text = "OK")
+                                      If okButton IsNot Nothing Then okButton.PerformClick() Else dialog.Close()
                                   End If
                               End Sub
         tick.Start()

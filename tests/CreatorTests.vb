@@ -143,6 +143,26 @@ Public Class CreatorTests
     End Sub
 
     <Fact>
+    Public Sub ColourButtonsSetTheBoxesAndThePreview()
+        App.Run(Sub()
+                    Dim card = OpenCreator(False)
+                    Try
+                        card.ColorDialog1.Color = Drawing.Color.FromArgb(10, 20, 30)
+                        App.AnswerNextDialog()
+                        card.Button2.PerformClick()
+                        card.ColorDialog2.Color = Drawing.Color.FromArgb(200, 150, 100)
+                        App.AnswerNextDialog()
+                        card.namebackchange.PerformClick()
+                        Assert.Equal({"10", "20", "30", "200", "150", "100"}, {card.nameforeR.Text, card.nameforeG.Text, card.nameforeB.Text, card.namebackR.Text, card.namebackG.Text, card.namebackB.Text})
+                        Assert.Equal(Drawing.Color.FromArgb(10, 20, 30).ToArgb(), card.homename.ForeColor.ToArgb())
+                        Assert.Equal(Drawing.Color.FromArgb(200, 150, 100).ToArgb(), card.homename.BackColor.ToArgb())
+                    Finally
+                        card.Button4.PerformClick()
+                    End Try
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NameBoxesRefuseCommasAndNumberBoxesRefuseLetters()
         App.Run(Sub()
                     Dim card = OpenCreator(True)
