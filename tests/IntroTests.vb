@@ -22,4 +22,16 @@ Public Class IntroTests
                     Assert.True(intro.Button3.Enabled)
                 End Sub)
     End Sub
+
+    <Fact>
+    Public Sub LoadIgnoresAFileThatIsNotGps()
+        Dim renamed = IO.Path.Combine(IO.Path.GetTempPath(), "visitor-" & Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.Copy(App.Data("visitor.gps"), renamed)
+        App.Run(Sub()
+                    App.AnswerNextDialog(renamed)
+                    App.Intro.Button1.PerformClick()
+                    Assert.NotEqual("Eastvale United", App.Intro.homename.Text)
+                End Sub)
+        IO.File.Delete(renamed)
+    End Sub
 End Class
