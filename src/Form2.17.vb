@@ -179,9 +179,10 @@ Partial Public Class Form2
                     ' Every period end other than half time whistles here, before the branches
                     ' decide what follows.
                     sounddoublewhistle()
-                    ' Minute 90 or 60 closes regulation. This branch settles the result, the
-                    ' second-leg aggregate, or which tie-break format follows.
-                    If timer = 90 Or timer = 60 Then
+                    ' Minute 90 closes regulation with 45-minute halves (ComboBox1 index 0), and
+                    ' minute 60 with 30-minute halves (index 1). This branch settles the result,
+                    ' the second-leg aggregate, or which tie-break format follows.
+                    If (timer = 90 And (Intro.ComboBox1.SelectedIndex = 0)) Or (timer = 60 And (Intro.ComboBox1.SelectedIndex = 1)) Then
                         NEXTBUTTON.Enabled = False
                         shooth.Visible = False
                         shootv.Visible = False

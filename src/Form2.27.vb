@@ -238,6 +238,7 @@ Partial Public Class Form2
                     vsubbutton.Visible = False
                     vautosubtime = True
                 Else
+                    vsubbutton.Visible = True
                     Visitorstarters.CurrentCell = Visitorstarters.Item(1, 10)
                     Visitorbench.CurrentCell = Visitorbench.Item(1, 0)
                     Visitorstarters.Rows(10).Selected = True

@@ -25,6 +25,7 @@ Partial Public Class Form2
         corneraction = False
         clockrun = False
         goalkickpost = False
+        Goldengoal = False
         vscore = 0
         hscore = 0
         PKresultforbox = " "

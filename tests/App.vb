@@ -126,10 +126,14 @@ Public Module Match
         Return App.OpenForm(Of GoalProSoccer.Form2)()
     End Function
 
-    ''' <summary>Answers a shoot button when one shows, else presses NEXT, until the clock reads FT.</summary>
-    Public Sub PlayToFullTime(game As GoalProSoccer.Form2)
+    ''' <summary>
+    ''' Answers a shoot button when one shows, else presses NEXT, until the clock reads FT or, if
+    ''' given, stopAfter holds after a click.
+    ''' </summary>
+    Public Sub PlayToFullTime(game As GoalProSoccer.Form2, Optional stopAfter As Func(Of Boolean) = Nothing)
         For clicks = 1 To 3000
             If game.time.Text = "FT" Then Return
+            If stopAfter IsNot Nothing AndAlso clicks > 1 AndAlso stopAfter() Then Return
             If game.shootv.Visible Then
                 game.shootv.PerformClick()
             ElseIf game.shooth.Visible Then

@@ -16,3 +16,54 @@ Public Class MatchTests
                 End Sub)
     End Sub
 End Class
+
+Public Class ExtraTimeTests
+
+    <Fact>
+    Public Sub ThirtyMinuteHalvesLevelAfterExtraTimeEndInATie()
+        App.Run(Sub()
+                    App.Intro.ComboBox1.SelectedIndex = 1
+                    App.Intro.ComboBox2.SelectedIndex = 2
+                    Dim game = Match.Start(True, True)
+                    Try
+                        ' Level before every click, so that the whistles at 60' and 90' find it level.
+                        Match.PlayToFullTime(game, Function()
+                                                       GoalProSoccer.Module1.hscore = GoalProSoccer.Module1.vscore
+                                                       Return False
+                                                   End Function)
+                        Assert.Equal(90, GoalProSoccer.Module1.timer)
+                        Assert.Single(Text.RegularExpressions.Regex.Matches(game.Matchsummary.Text, "headed to extra time"))
+                    Finally
+                        Match.Leave(game)
+                        App.Intro.ComboBox1.SelectedIndex = 0
+                        App.Intro.ComboBox2.SelectedIndex = 0
+                    End Try
+                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MenuEndsGoldenGoalPlaySoTheNextMatchGoesOnAfterAGoal()
+        App.Run(Sub()
+                    Dim game = Match.Start(True, True)
+                    ' As a golden-goal extra time that ends level leaves it.
+                    GoalProSoccer.Module1.Goldengoal = True
+                    Match.Leave(game)
+                    For matches = 1 To 5
+                        game = Match.Start(True, True)
+                        Try
+                            Match.PlayToFullTime(game, Function() GoalProSoccer.Module1.vscore + GoalProSoccer.Module1.hscore > 0)
+                            If game.time.Text <> "FT" Then
+                                For clicks = 1 To 3
+                                    game.NEXTBUTTON.PerformClick()
+                                Next
+                                Assert.NotEqual("FT", game.time.Text)
+                                Return
+                            End If
+                        Finally
+                            Match.Leave(game)
+                        End Try
+                    Next
+                    Throw New Xunit.Sdk.XunitException("no goal in five matches")
+                End Sub)
+    End Sub
+End Class

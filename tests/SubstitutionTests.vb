@@ -52,3 +52,39 @@ Public Class SubstitutionTests
                 End Sub)
     End Sub
 End Class
+
+Public Class GoalSubstitutionTests
+
+    <Fact>
+    Public Sub AfterAHomeGoalTheHumanVisitorsAreOfferedTheirSub()
+        App.Run(Sub()
+                    Dim seen = ""
+                    For matches = 1 To 8
+                        Dim game = Match.Start(False, False)
+                        ' The weakest keeper rating, so that home goals come soon.
+                        game.Visitorstarters.Item(2, 0).Value = "6"
+                        Dim homeGoals = 0
+                        Try
+                            ' A shot's goal; enablesubs tells goals by the "GOAL" that opens the line.
+                            Match.PlayToFullTime(game, Function()
+                                                           Dim scored = GoalProSoccer.Module1.hscore > homeGoals And game.pbp.Text.StartsWith("GOAL")
+                                                           homeGoals = GoalProSoccer.Module1.hscore
+                                                           Return scored
+                                                       End Function)
+                            If game.time.Text <> "FT" Then
+                                Assert.True(game.vsubbutton.Visible, game.time.Text & " " & game.pbp.Text)
+                                Dim benchPlayer = game.Visitorbench.Item(1, 0).Value
+                                game.vsubbutton.PerformClick()
+                                Assert.Equal(benchPlayer, game.Visitorstarters.Item(1, 10).Value)
+                                Assert.Equal("Substitutions remaining: 2", game.vsubstitutes.Text)
+                                Return
+                            End If
+                        Finally
+                            seen &= game.time.Text & " " & GoalProSoccer.Module1.vscore & "-" & GoalProSoccer.Module1.hscore & " " & game.scoringsummary.Text.Replace(vbCrLf, "|").Replace(vbLf, "|") & " // "
+                            Match.Leave(game)
+                        End Try
+                    Next
+                    Throw New Xunit.Sdk.XunitException("no home goal in eight matches " & seen)
+                End Sub)
+    End Sub
+End Class
