@@ -58,7 +58,6 @@ Public Class GoalSubstitutionTests
     <Fact>
     Public Sub AfterAHomeGoalTheHumanVisitorsAreOfferedTheirSub()
         App.Run(Sub()
-                    Dim seen = ""
                     For matches = 1 To 8
                         Dim game = Match.Start(False, False)
                         ' The weakest keeper rating, so that home goals come soon.
@@ -80,11 +79,10 @@ Public Class GoalSubstitutionTests
                                 Return
                             End If
                         Finally
-                            seen &= game.time.Text & " " & GoalProSoccer.Module1.vscore & "-" & GoalProSoccer.Module1.hscore & " " & game.scoringsummary.Text.Replace(vbCrLf, "|").Replace(vbLf, "|") & " // "
                             Match.Leave(game)
                         End Try
                     Next
-                    Throw New Xunit.Sdk.XunitException("no home goal in eight matches " & seen)
+                    Throw New Xunit.Sdk.XunitException("no home goal in eight matches")
                 End Sub)
     End Sub
 End Class
