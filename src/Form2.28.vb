@@ -28,8 +28,8 @@ Partial Public Class Form2
             ' Rows 0 to 10 are the eleven starters. Same range as the check above.
             For iloop As Integer = 0 To 10 Step 1
                 ' A row whose column 3 is "R" or "YR", or starts with "-", keeps its mark, so it
-                ' stays out of later rounds. Column 3 must be non-empty for the Substring call.
-                If Visitorstarters.Item(3, iloop).Value <> "R" And Visitorstarters.Item(3, iloop).Value.substring(0, 1) <> "-" And Visitorstarters.Item(3, iloop).Value <> "YR" Then
+                ' stays out of later rounds. An empty column 3 counts as not marked.
+                If Visitorstarters.Item(3, iloop).Value <> "R" And Not Visitorstarters.Item(3, iloop).Value.StartsWith("-") And Visitorstarters.Item(3, iloop).Value <> "YR" Then
                     ' Remove(0, 1) drops only the first character, the "-" mark. For example,
                     ' "-ABC" becomes "ABC". This assumes every row reaching here starts with "-",
                     ' which the eleven-row check above guarantees.

@@ -67,3 +67,41 @@ Public Class ExtraTimeTests
                 End Sub)
     End Sub
 End Class
+
+Public Class ShootoutTests
+
+    ''' <summary>Every shootout kick scores; other rolls stay random.</summary>
+    Private Class ScoringDice
+        Inherits Random
+        Public Overrides Function [Next](minValue As Integer, maxValue As Integer) As Integer
+            Return If(minValue = 1 And maxValue = 101, 50, MyBase.Next(minValue, maxValue))
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub ShootoutLevelAfterElevenKicksEachGoesOnWithTheFirstTakersAgain()
+        App.Run(Sub()
+                    App.Intro.ComboBox2.SelectedIndex = 1
+                    Dim game = Match.Start(True, True)
+                    Try
+                        Match.PlayToFullTime(game, Function()
+                                                       If game.time.Text <> "PK" Then
+                                                           GoalProSoccer.Module1.hscore = GoalProSoccer.Module1.vscore
+                                                           Return False
+                                                       End If
+                                                       GoalProSoccer.Module1.Dice = New ScoringDice()
+                                                       Return GoalProSoccer.Module1.pkround > 24
+                                                   End Function)
+                        Assert.Equal("PK", game.time.Text)
+                        ' Twelve kicks each: the marks were cleared once every visiting taker had
+                        ' shot, and row 10 shoots first again (a red card can keep more marked).
+                        Assert.StartsWith("-", CStr(game.Visitorstarters.Item(1, 10).Value))
+                        Assert.InRange(Enumerable.Range(0, 11).Count(Function(row) CStr(game.Visitorstarters.Item(1, row).Value).StartsWith("-")), 1, 10)
+                    Finally
+                        GoalProSoccer.Module1.Dice = New Random()
+                        Match.Leave(game)
+                        App.Intro.ComboBox2.SelectedIndex = 0
+                    End Try
+                End Sub)
+    End Sub
+End Class
