@@ -22,40 +22,41 @@ Partial Public Class Createfromcard
             MsgBox("Please add the team's home league.", vbOKOnly, "Goal Pro Soccer!")
         ElseIf teamabb.Text = "" Or teamabb.Text = " " Then
             MsgBox("Please add the team's abbreviation.", vbOKOnly, "Goal Pro Soccer!")
-        ElseIf player0.Text = "" Or player1.Text = "" Or player2.Text = "" Or player3.Text = "" Or player4.Text = "" Or player5.Text = "" Or player6.Text = "" Or player7.Text = "" Or player8.Text = "" Or player9.Text = "" Or player10.Text = "" Or player11.Text = "" Or player12.Text = "" Or player13.Text = "" Or player14.Text = "" Or player15.Text = "" Then
+        ElseIf player0.Text = "" Or player1.Text = "" Or player2.Text = "" Or player3.Text = "" Or player4.Text = "" Or player5.Text = "" Or player6.Text = "" Or player7.Text = "" Or player8.Text = "" Or player9.Text = "" Or player10.Text = "" Or player11.Text = "" Or player12.Text = "" Or player13.Text = "" Or player14.Text = "" Or player15.Text = "" Or player16.Text = "" Then
             MsgBox("Please make sure all player spots are filled.", vbOKOnly, "Goal Pro Soccer!")
-        ElseIf player0.Text = " " Or player1.Text = " " Or player2.Text = " " Or player3.Text = " " Or player4.Text = " " Or player5.Text = " " Or player6.Text = " " Or player7.Text = " " Or player8.Text = " " Or player9.Text = " " Or player10.Text = " " Or player11.Text = " " Or player12.Text = " " Or player13.Text = " " Or player14.Text = " " Or player15.Text = " " Then
+        ElseIf player0.Text = " " Or player1.Text = " " Or player2.Text = " " Or player3.Text = " " Or player4.Text = " " Or player5.Text = " " Or player6.Text = " " Or player7.Text = " " Or player8.Text = " " Or player9.Text = " " Or player10.Text = " " Or player11.Text = " " Or player12.Text = " " Or player13.Text = " " Or player14.Text = " " Or player15.Text = " " Or player16.Text = " " Then
             MsgBox("Please make sure all player spots are filled.", vbOKOnly, "Goal Pro Soccer!")
         Else
-            ' Only an empty box or a value above 255 is rewritten: "" becomes "0" and 300 becomes
-            ' "255". This runs before the mode check, so both file writers emit the clamped text.
+            ' Only an empty or non-numeric box or a value above 255 is rewritten: "" or " "
+            ' becomes "0" and 300 becomes "255". This runs before the mode check, so both file
+            ' writers emit the clamped text.
             ' The boxes keep the new values even if the save dialog is later cancelled.
-            If nameforeR.Text = "" Then
+            If Not IsNumeric(nameforeR.Text) Then
                 nameforeR.Text = "0"
             ElseIf CInt(nameforeR.Text) > 255 Then
                 nameforeR.Text = "255"
             End If
-            If nameforeG.Text = "" Then
+            If Not IsNumeric(nameforeG.Text) Then
                 nameforeG.Text = "0"
             ElseIf CInt(nameforeG.Text) > 255 Then
                 nameforeG.Text = "255"
             End If
-            If nameforeB.Text = "" Then
+            If Not IsNumeric(nameforeB.Text) Then
                 nameforeB.Text = "0"
             ElseIf CInt(nameforeB.Text) > 255 Then
                 nameforeB.Text = "255"
             End If
-            If namebackR.Text = "" Then
+            If Not IsNumeric(namebackR.Text) Then
                 namebackR.Text = "0"
             ElseIf CInt(namebackR.Text) > 255 Then
                 namebackR.Text = "255"
             End If
-            If namebackG.Text = "" Then
+            If Not IsNumeric(namebackG.Text) Then
                 namebackG.Text = "0"
             ElseIf CInt(namebackG.Text) > 255 Then
                 namebackG.Text = "255"
             End If
-            If namebackB.Text = "" Then
+            If Not IsNumeric(namebackB.Text) Then
                 namebackB.Text = "0"
             ElseIf CInt(namebackB.Text) > 255 Then
                 namebackB.Text = "255"
@@ -158,10 +159,11 @@ Partial Public Class Createfromcard
                 End If
                 ' Goals are divided by games below, so a "0" in either box gives rating "0" before
                 ' any division happens. The test compares text, which is why blank boxes were
-                ' turned into "0" first. The same block repeats for players 2 to 14 and 16.
+                ' turned into "0" first; games written otherwise, such as "00", are caught when
+                ' read as a number. The same block repeats for players 2 to 14 and 16.
                 ' player0 and player15 are the goalkeepers and are rated from their own lists
                 ' instead.
-                If player1gp.Text = "0" Or player1g.Text = "0" Then
+                If player1gp.Text = "0" Or player1g.Text = "0" OrElse CInt(player1gp.Text) = 0 Then
                     player1createrat = "0"
                 Else
                     ' The / operator on two integers yields a Double, which is stored here as
@@ -201,7 +203,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player2gp.Text = "0" Or player2g.Text = "0" Then
+                If player2gp.Text = "0" Or player2g.Text = "0" OrElse CInt(player2gp.Text) = 0 Then
                     player2createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player2g.Text) / CInt(player2gp.Text)
@@ -229,7 +231,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player3gp.Text = "0" Or player3g.Text = "0" Then
+                If player3gp.Text = "0" Or player3g.Text = "0" OrElse CInt(player3gp.Text) = 0 Then
                     player3createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player3g.Text) / CInt(player3gp.Text)
@@ -257,7 +259,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player4gp.Text = "0" Or player4g.Text = "0" Then
+                If player4gp.Text = "0" Or player4g.Text = "0" OrElse CInt(player4gp.Text) = 0 Then
                     player4createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player4g.Text) / CInt(player4gp.Text)
@@ -285,7 +287,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player5gp.Text = "0" Or player5g.Text = "0" Then
+                If player5gp.Text = "0" Or player5g.Text = "0" OrElse CInt(player5gp.Text) = 0 Then
                     player5createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player5g.Text) / CInt(player5gp.Text)
@@ -313,7 +315,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player6gp.Text = "0" Or player6g.Text = "0" Then
+                If player6gp.Text = "0" Or player6g.Text = "0" OrElse CInt(player6gp.Text) = 0 Then
                     player6createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player6g.Text) / CInt(player6gp.Text)
@@ -341,7 +343,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player7gp.Text = "0" Or player7g.Text = "0" Then
+                If player7gp.Text = "0" Or player7g.Text = "0" OrElse CInt(player7gp.Text) = 0 Then
                     player7createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player7g.Text) / CInt(player7gp.Text)
@@ -369,7 +371,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player8gp.Text = "0" Or player8g.Text = "0" Then
+                If player8gp.Text = "0" Or player8g.Text = "0" OrElse CInt(player8gp.Text) = 0 Then
                     player8createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player8g.Text) / CInt(player8gp.Text)
@@ -397,7 +399,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player9gp.Text = "0" Or player9g.Text = "0" Then
+                If player9gp.Text = "0" Or player9g.Text = "0" OrElse CInt(player9gp.Text) = 0 Then
                     player9createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player9g.Text) / CInt(player9gp.Text)
@@ -425,7 +427,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player10gp.Text = "0" Or player10g.Text = "0" Then
+                If player10gp.Text = "0" Or player10g.Text = "0" OrElse CInt(player10gp.Text) = 0 Then
                     player10createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player10g.Text) / CInt(player10gp.Text)
@@ -453,7 +455,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player11gp.Text = "0" Or player11g.Text = "0" Then
+                If player11gp.Text = "0" Or player11g.Text = "0" OrElse CInt(player11gp.Text) = 0 Then
                     player11createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player11g.Text) / CInt(player11gp.Text)
@@ -481,7 +483,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player12gp.Text = "0" Or player12g.Text = "0" Then
+                If player12gp.Text = "0" Or player12g.Text = "0" OrElse CInt(player12gp.Text) = 0 Then
                     player12createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player12g.Text) / CInt(player12gp.Text)
@@ -509,7 +511,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player13gp.Text = "0" Or player13g.Text = "0" Then
+                If player13gp.Text = "0" Or player13g.Text = "0" OrElse CInt(player13gp.Text) = 0 Then
                     player13createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player13g.Text) / CInt(player13gp.Text)
@@ -537,7 +539,7 @@ Partial Public Class Createfromcard
                         End If
                     End If
                 End If
-                If player14gp.Text = "0" Or player14g.Text = "0" Then
+                If player14gp.Text = "0" Or player14g.Text = "0" OrElse CInt(player14gp.Text) = 0 Then
                     player14createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player14g.Text) / CInt(player14gp.Text)
@@ -590,7 +592,7 @@ Partial Public Class Createfromcard
                     goalie1createrat = "6"
                 End If
                 ' player16 is rated with the same goals-per-game bands as players 1 to 14.
-                If player16gp.Text = "0" Or player16g.Text = "0" Then
+                If player16gp.Text = "0" Or player16g.Text = "0" OrElse CInt(player16gp.Text) = 0 Then
                     player16createrat = "0"
                 Else
                     Dim playervalue As Decimal = CInt(player16g.Text) / CInt(player16gp.Text)

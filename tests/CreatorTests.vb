@@ -48,6 +48,7 @@ Public Class CreatorTests
                     card.ROFF.SelectedItem = "C"
                     card.HDEF.SelectedItem = "D"
                     card.RDEF.SelectedItem = "E"
+                    card.namebackB.Text = " "
                     App.AnswerNextDialog(file)
                     card.Button3.PerformClick()
                     card.Button4.PerformClick()
@@ -65,6 +66,7 @@ Public Class CreatorTests
                     Assert.Equal("1", intro.visitorbench.Item(2, 4).Value)
                     Assert.Equal("Keeper Two", intro.visitorbench.Item(1, 5).Value)
                     Assert.Equal("E", intro.road_rd.Text)
+                    Assert.Equal(0, intro.visitorname.BackColor.B)
                 End Sub)
         IO.File.Delete(file)
     End Sub
@@ -83,6 +85,7 @@ Public Class CreatorTests
                         card.player1g.Text = "12" : card.player1gp.Text = "16"
                         card.player2g.Text = "20" : card.player2gp.Text = "10"
                         card.player3g.Text = "3" : card.player3gp.Text = "4"
+                        card.player4g.Text = "5" : card.player4gp.Text = "00"
                         card.gk0rat.SelectedIndex = 0
                         card.gk1rat.SelectedIndex = 4
                         card.HSG.SelectedIndex = 0
@@ -98,7 +101,8 @@ Public Class CreatorTests
         Dim team = Fields(file)
         Assert.Equal({"A", "G", "G", "A"}, team.Skip(15).Take(4))
         Assert.Equal("10", team(21))
-        ' 12 in 16 is 0.75 with ten goals or more: 2; 20 in 10: 4; 3 in 4 with fewer than ten: 1.
+        ' 12 in 16 is 0.75 with ten goals or more: 2; 20 in 10: 4; 3 in 4 with fewer than ten: 1;
+        ' no games ("00"): 0.
         Assert.Equal({"2", "4", "1", "0"}, {team(24), team(27), team(30), team(33)})
         Assert.Equal("6", team(69))
         IO.File.Delete(file)
@@ -136,6 +140,11 @@ Public Class CreatorTests
                         card.Button3.PerformClick()
                         Assert.StartsWith("Goal Pro Soccer!: ", App.Answered)
                         Assert.Contains("Please name this team.", App.Answered)
+                        FillTeam(card)
+                        card.player16.Text = ""
+                        App.AnswerNextDialog()
+                        card.Button3.PerformClick()
+                        Assert.Contains("Please make sure all player spots are filled.", App.Answered)
                     Finally
                         card.Button4.PerformClick()
                     End Try
