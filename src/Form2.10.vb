@@ -380,9 +380,9 @@ Partial Public Class Form2
                     Case 2
                         pbp.Text = assistor & " passes it to an empty space on the field... " & defender & " takes it away..."
                     Case 3
-                        pbp.Text = assistor & " turns the ball over to " & defender & " on the " & teama & " side of midfield..."
+                        pbp.Text = assistor & " turns the ball over to " & defender & " on the " & teamb & " side of midfield..."
                     Case 4
-                        pbp.Text = assistor & " loses the ball to " & defender & ", on the " & teama & " side of midfield..."
+                        pbp.Text = assistor & " loses the ball to " & defender & ", on the " & teamb & " side of midfield..."
                     Case 5
                         pbp.Text = assistor & " passes to... well, nobody. " & defender & " picks it up..."
                 End Select
