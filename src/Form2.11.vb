@@ -92,10 +92,11 @@ Partial Public Class Form2
             ' describes holding or dribbling alone.
             If assistor = attacker Then
                 ' And binds tighter than Or, so this reads as (visitor and zone 2) or (home and
-                ' zone 7). The pairs mirror the field: for the visitor, zone n reads as zone 9 - n
-                ' does for the home side, e.g. 2 and 7, 3 and 6, 4 and 5. Zone 2 for the visitor
-                ' is deep in its own end, and zone 7 is near the home goal.
-                If vpossession = True And zone = 2 Or vpossession = False And zone = 7 Then
+                ' zone 7), then the same for zone 1 and zone 8. The pairs mirror the field: for the
+                ' visitor, zone n reads as zone 9 - n does for the home side, e.g. 2 and 7, 3 and 6,
+                ' 4 and 5. Zone 2 for the visitor is deep in its own end, and zone 7 is near the
+                ' home goal; zones 1 and 8 are the boxes at those ends.
+                If vpossession = True And zone = 2 Or vpossession = False And zone = 7 Or vpossession = True And zone = 1 Or vpossession = False And zone = 8 Then
 
                     Select Case Roll
                         Case 1
@@ -175,7 +176,7 @@ Partial Public Class Form2
                             pbp.Text = assistor & " races over to a better shooting angle, now with a hole..."
                     End Select
                 End If
-            ElseIf vpossession = True And zone = 2 Or vpossession = False And zone = 7 Then
+            ElseIf vpossession = True And zone = 2 Or vpossession = False And zone = 7 Or vpossession = True And zone = 1 Or vpossession = False And zone = 8 Then
                 Select Case Roll
                     Case 1
                         pbp.Text = assistor & " passes laterally to " & attacker & ", unchallenged deep in the defensive end..."
