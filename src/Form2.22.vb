@@ -517,6 +517,7 @@ Partial Public Class Form2
                         soundlongwhistle()
                         pbp.Text = "The corner sails in... players coming together, and everyone missed it!  That's a goal kick.  Wait, " + cornerdefender + " is down hurt , and will have to leave... " + cornerdefender + " will likely miss the next match as well."
                         refstoppage = refstoppage + 1
+                        vsubbutton.Visible = True
                         If vpossession = True Then
                             hdefense = hdefense - 1
                             If hdefense < 0 Then hdefense = 0
