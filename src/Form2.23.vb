@@ -32,7 +32,7 @@ Partial Public Class Form2
         ' (sent off or injured), the current passer, and blank cells are skipped.
         If attacker = " " Or attacker = "" Then
             If vpossession = True Then
-                Do Until attacker.Substring(0, 1) <> "-" And _
+                Do Until Microsoft.VisualBasic.Left(attacker, 1) <> "-" And _
                  attacker <> assistor1 And _
                   attacker <> " " And _
                    attacker <> ""
@@ -40,7 +40,7 @@ Partial Public Class Form2
                     attacker = Visitorstarters(1, vstarter).Value
                 Loop
             Else
-                Do Until attacker.Substring(0, 1) <> "-" And _
+                Do Until Microsoft.VisualBasic.Left(attacker, 1) <> "-" And _
                  attacker <> assistor1 And _
                   attacker <> " " And _
                    attacker <> ""
@@ -54,7 +54,7 @@ Partial Public Class Form2
         ' the reverse otherwise.
         If defender = " " Or defender = "" Then
             If vpossession = True Then
-                Do Until defender.Substring(0, 1) <> "-" And _
+                Do Until Microsoft.VisualBasic.Left(defender, 1) <> "-" And _
                  defender <> assistor1 And _
                   defender <> " " And _
                    defender <> ""
@@ -62,7 +62,7 @@ Partial Public Class Form2
                     defender = homestarters(1, dfender).Value
                 Loop
             Else
-                Do Until defender.Substring(0, 1) <> "-" And _
+                Do Until Microsoft.VisualBasic.Left(defender, 1) <> "-" And _
                  defender <> assistor1 And _
                   defender <> " " And _
                    defender <> ""
@@ -95,14 +95,14 @@ Partial Public Class Form2
             ' is redrawn from rows 3 to 10 if it starts with "-" or equals the passer. The test
             ' comes before any draw, so an attacker that already passes is kept. When the loop
             ' exits, the attacker is an active player other than assistor1.
-            Do Until attacker.Substring(0, 1) <> "-" And _
+            Do Until Microsoft.VisualBasic.Left(attacker, 1) <> "-" And _
              attacker <> assistor1
                 assistorstay = Dice.Next(3, 11)
                 attacker = Visitorstarters(1, assistorstay).Value
             Loop
         Else
             zone = zone
-            Do Until attacker.Substring(0, 1) <> "-" And _
+            Do Until Microsoft.VisualBasic.Left(attacker, 1) <> "-" And _
              attacker <> assistor1
                 assistoraction = Dice.Next(3, 11)
                 attacker = homestarters(1, assistoraction).Value
@@ -225,7 +225,7 @@ Partial Public Class Form2
                         ' draw is always made. The new passer comes from rows 1 to 10 of the side
                         ' that just got the ball, skipping names marked with "-".
                         assistor1 = "-"
-                        Do Until assistor1.Substring(0, 1) <> "-"
+                        Do Until Microsoft.VisualBasic.Left(assistor1, 1) <> "-" And assistor1 <> "" And assistor1 <> " "
                             switcher3 = Dice.Next(1, 11)
                             assistor1 = homestarters(1, switcher3).Value
                         Loop
@@ -237,7 +237,7 @@ Partial Public Class Form2
                     Else
                         balltovis()
                         assistor1 = "-"
-                        Do Until assistor1.Substring(0, 1) <> "-"
+                        Do Until Microsoft.VisualBasic.Left(assistor1, 1) <> "-" And assistor1 <> "" And assistor1 <> " "
                             switcher3 = Dice.Next(1, 11)
                             assistor1 = Visitorstarters(1, switcher3).Value
                         Loop
