@@ -557,6 +557,9 @@ Partial Public Class Form2
                 soundlongwhistle()
                 pbp.Text = assistor1 & " passes to " & attacker & ", who is HIT HARD by " & defender & "! There's the whistle, AND a card for the foul! Now the players are all coming together! The referee has control, so nothing more will come of this..."
                 pbp.Refresh()
+                ' Logged before cardtime(), which writes its own line for a send-off.
+                Matchsummary.AppendText(vbNewLine & time.Text & vbTab & " " & pbp.Text)
+                Matchsummary.Refresh()
                 'They're coming together, so only one card is warranted here I think
                 clockrun = True
                 ' Only the defender is carded, and only the defending side's foul and yellow
