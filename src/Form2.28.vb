@@ -60,8 +60,8 @@ Partial Public Class Form2
             homestarters.Item(1, 9).Value.substring(0, 1) = "-" And
             homestarters.Item(1, 10).Value.substring(0, 1) = "-" Then
             For iloop As Integer = 0 To 10 Step 1
-                ' Here a row is skipped when column 3 is "R" or "YR" or equals "-" exactly.
-                If homestarters.Item(3, iloop).Value <> "R" And homestarters.Item(3, iloop).Value <> "-" And homestarters.Item(3, iloop).Value <> "YR" Then
+                ' Here a row is skipped when column 3 is "R" or "YR" or starts with "-".
+                If homestarters.Item(3, iloop).Value <> "R" And Not homestarters.Item(3, iloop).Value.StartsWith("-") And homestarters.Item(3, iloop).Value <> "YR" Then
                     Dim stringvar As String = homestarters.Item(1, iloop).Value.remove(0, 1)
                     homestarters.Item(1, iloop).Value = stringvar
                     homestarters.Item(1, iloop).Style.Font = New Font(New FontFamily("Microsoft sans serif"), 6.75, FontStyle.Bold)
