@@ -27,7 +27,7 @@ Partial Public Class Form2
         Try
             ' Opening by path creates the file, or empties an existing one, and writes UTF-8 text.
             ' The user already confirmed the name in the dialog.
-            Dim SW As New StreamWriter(D1.FileName)
+            Using SW As New StreamWriter(D1.FileName)
 
             ' SelectedIndex 0 gives the home-site form "visitor @ home", followed by hraw(5) in
             ' parentheses. Every other index, including -1 when nothing is selected, gives
@@ -506,7 +506,11 @@ Partial Public Class Form2
 
             SW.WriteLine("GOALS" & vbTab & "CARDS")
 
-            SW.WriteLine("     " & vbTab & "     " & vbTab & homestarters.Item(1, 0).Value.ToString & " (GK)")
+            If homestarters.Item(1, 0).Value.substring(0, 1) = "-" Then
+                SW.WriteLine("     " & vbTab & "     " & vbTab & homestarters.Item(1, 0).Value.Remove(0, 1).ToString & " (GK)")
+            Else
+                SW.WriteLine("     " & vbTab & "     " & vbTab & homestarters.Item(1, 0).Value.ToString & " (GK)")
+            End If
 
             ' Same layout as the visitor starters: goals from column 4, cards from column 3, name
             ' from column 1, with any leading "-" removed from cards and name.
@@ -742,7 +746,9 @@ Partial Public Class Form2
             ' Closing flushes the buffered text to disk. Before this point the file on disk may
             ' hold only part of the report.
             SW.Close()
+            End Using
         Catch ex As Exception
+            MsgBox(ex.Message, vbOKOnly, "Goal Pro Soccer!")
         End Try
     End Sub
 
