@@ -1085,7 +1085,7 @@ Partial Public Class Form2
                     End If
                 Else
                     If vraw(2) = "1" And hraw(2) = "1" Then
-                        pbp.Text = "That'll do it! Our final score from " & hraw(5) & ": The " & hraw(0) & " " & hraw(1) & " " & hscore.ToString & " and the " & vraw(0) & " " & vraw(1) & " " & vscore.ToString & "!"
+                        pbp.Text = "That'll do it! Our final score: The " & hraw(0) & " " & hraw(1) & " " & hscore.ToString & " and the " & vraw(0) & " " & vraw(1) & " " & vscore.ToString & "!"
                     ElseIf vraw(2) = "1" And hraw(2) = "0" Then
                         pbp.Text = "That'll do it! Our final score: " & hraw(0) & " " & hscore.ToString & " and the " & vraw(0) & " " & vraw(1) & " " & vscore.ToString & "!"
                     ElseIf vraw(2) = "0" And hraw(2) = "1" Then
