@@ -48,21 +48,20 @@ Partial Public Class Form2
             oppstarter = Visitorstarters.Item(1, cross).Value
             ' A name starting with "-" is skipped. Every cell read here must hold at least one
             ' character, because Substring(0, 1) throws on an empty string. The fallback writes to
-            ' attacker and tries rows 8, 7, 9, 6, 10, 5, then 4. Row 4 is taken without a check,
-            ' and oppstarter keeps the rolled row's value.
+            ' oppstarter and tries rows 8, 7, 9, 6, 10, 5, then 4. Row 4 is taken without a check.
             If oppstarter.Substring(0, 1) = "-" Then
-                attacker = Visitorstarters.Item(1, 8).Value
-                If attacker.Substring(0, 1) = "-" Then
-                    attacker = Visitorstarters.Item(1, 7).Value
-                    If attacker.Substring(0, 1) = "-" Then
-                        attacker = Visitorstarters.Item(1, 9).Value
-                        If attacker.Substring(0, 1) = "-" Then
-                            attacker = Visitorstarters.Item(1, 6).Value
-                            If attacker.Substring(0, 1) = "-" Then
-                                attacker = Visitorstarters.Item(1, 10).Value
-                                If attacker.Substring(0, 1) = "-" Then
-                                    attacker = Visitorstarters.Item(1, 5).Value
-                                    If attacker.Substring(0, 1) = "-" Then attacker = Visitorstarters.Item(1, 4).Value
+                oppstarter = Visitorstarters.Item(1, 8).Value
+                If oppstarter.Substring(0, 1) = "-" Then
+                    oppstarter = Visitorstarters.Item(1, 7).Value
+                    If oppstarter.Substring(0, 1) = "-" Then
+                        oppstarter = Visitorstarters.Item(1, 9).Value
+                        If oppstarter.Substring(0, 1) = "-" Then
+                            oppstarter = Visitorstarters.Item(1, 6).Value
+                            If oppstarter.Substring(0, 1) = "-" Then
+                                oppstarter = Visitorstarters.Item(1, 10).Value
+                                If oppstarter.Substring(0, 1) = "-" Then
+                                    oppstarter = Visitorstarters.Item(1, 5).Value
+                                    If oppstarter.Substring(0, 1) = "-" Then oppstarter = Visitorstarters.Item(1, 4).Value
                                 End If
                             End If
                         End If
@@ -87,18 +86,18 @@ Partial Public Class Form2
             oppstarter = homestarters.Item(1, cross).Value
             ' Same fallback order as the visitor branch, read from homestarters.
             If oppstarter.Substring(0, 1) = "-" Then
-                attacker = homestarters.Item(1, 8).Value
-                If attacker.Substring(0, 1) = "-" Then
-                    attacker = homestarters.Item(1, 7).Value
-                    If attacker.Substring(0, 1) = "-" Then
-                        attacker = homestarters.Item(1, 9).Value
-                        If attacker.Substring(0, 1) = "-" Then
-                            attacker = homestarters.Item(1, 6).Value
-                            If attacker.Substring(0, 1) = "-" Then
-                                attacker = homestarters.Item(1, 10).Value
-                                If attacker.Substring(0, 1) = "-" Then
-                                    attacker = homestarters.Item(1, 5).Value
-                                    If attacker.Substring(0, 1) = "-" Then attacker = homestarters.Item(1, 4).Value
+                oppstarter = homestarters.Item(1, 8).Value
+                If oppstarter.Substring(0, 1) = "-" Then
+                    oppstarter = homestarters.Item(1, 7).Value
+                    If oppstarter.Substring(0, 1) = "-" Then
+                        oppstarter = homestarters.Item(1, 9).Value
+                        If oppstarter.Substring(0, 1) = "-" Then
+                            oppstarter = homestarters.Item(1, 6).Value
+                            If oppstarter.Substring(0, 1) = "-" Then
+                                oppstarter = homestarters.Item(1, 10).Value
+                                If oppstarter.Substring(0, 1) = "-" Then
+                                    oppstarter = homestarters.Item(1, 5).Value
+                                    If oppstarter.Substring(0, 1) = "-" Then oppstarter = homestarters.Item(1, 4).Value
                                 End If
                             End If
                         End If
