@@ -147,9 +147,8 @@ Partial Public Class Form2
     Sub dk()
         Dim angryred, aispotato, rosebud, bluntdram, freekidk As Integer
 
-        ' Only an exact "-" triggers a redraw here. Other names starting with "-" are kept, unlike
-        ' the check in idk.
-        If assistor1 = "-" Then
+        ' Any name starting with "-" triggers a redraw here, like the check in idk.
+        If assistor1 Like "-*" Then
             If vpossession Then
                 While assistor1.Substring(0, 1) = "-"
                     rosebud = Dice.Next(1, 11)
