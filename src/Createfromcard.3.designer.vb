@@ -1,5 +1,0 @@
-Partial Class Createfromcard
-    Inherits System.Windows.Forms.Form
-
-
-End Class
