@@ -6,20 +6,20 @@ Partial Public Class Form2
     ''' </summary>
     Sub idk()
 
-        Dim diceroll, bluntdram, freekidk, potato, fuzzyhuggins, boomerang, cheesepuff As Integer
+        Dim diceroll, vdefenderrow, resultroll, hkickerrow, hattackerrow, vattackerrow, vkickerrow As Integer
         If assistor1.Substring(0, 1) = "-" Then
             If vpossession Then
                 ' Names starting with "-" can't take the kick. This redraws until one doesn't, so
                 ' it never ends if all ten starters start with "-". Substring throws on an empty
                 ' name.
                 While assistor1.Substring(0, 1) = "-"
-                    cheesepuff = Dice.Next(1, 11)
-                    assistor1 = Visitorstarters(1, cheesepuff).Value
+                    vkickerrow = Dice.Next(1, 11)
+                    assistor1 = Visitorstarters(1, vkickerrow).Value
                 End While
             Else
                 While assistor1.Substring(0, 1) = "-"
-                    potato = Dice.Next(1, 11)
-                    assistor1 = homestarters(1, potato).Value
+                    hkickerrow = Dice.Next(1, 11)
+                    assistor1 = homestarters(1, hkickerrow).Value
                 End While
             End If
         End If
@@ -33,21 +33,21 @@ Partial Public Class Form2
             ' The attacker must differ from the kicker and must not start with "-". If no other
             ' starter qualifies, this loops forever.
             While Not ((attacker <> assistor1) And (attacker.Substring(0, 1) <> "-"))
-                boomerang = Dice.Next(1, 11)
-                attacker = Visitorstarters(1, boomerang).Value
+                vattackerrow = Dice.Next(1, 11)
+                attacker = Visitorstarters(1, vattackerrow).Value
             End While
             While defender.Substring(0, 1) = "-"
-                Dim nvm = Dice.Next(1, 11)
-                defender = homestarters(1, nvm).Value
+                Dim hdefenderrow = Dice.Next(1, 11)
+                defender = homestarters(1, hdefenderrow).Value
             End While
         Else
             While Not ((attacker <> assistor1) And (attacker.Substring(0, 1) <> "-"))
-                fuzzyhuggins = Dice.Next(1, 11)
-                attacker = homestarters(1, fuzzyhuggins).Value
+                hattackerrow = Dice.Next(1, 11)
+                attacker = homestarters(1, hattackerrow).Value
             End While
             While defender.Substring(0, 1) = "-"
-                bluntdram = Dice.Next(1, 11)
-                defender = Visitorstarters(1, bluntdram).Value
+                vdefenderrow = Dice.Next(1, 11)
+                defender = Visitorstarters(1, vdefenderrow).Value
             End While
         End If
 
@@ -70,7 +70,7 @@ Partial Public Class Form2
 
         ' Taken as 1 to 6. PASS0 comes up 1, 2, 3, 4 or 5 times in six for zones 2 to 6, always in
         ' zone 7, and never in zone 1.
-        freekidk = Dice.Next(1, 7)
+        resultroll = Dice.Next(1, 7)
 
         ' And binds tighter than Or, so each test reads (visitors And zone) Or (home And mirrored
         ' zone). A visitor zone z matches home zone 9 - z.
@@ -78,7 +78,7 @@ Partial Public Class Form2
             IDKresult = "PASS1"
 
         ElseIf vpossession And zone = 2 Or Not vpossession And zone = 7 Then
-            Select Case freekidk
+            Select Case resultroll
                 Case 1
                     IDKresult = "PASS0"
                 Case Else
@@ -86,7 +86,7 @@ Partial Public Class Form2
             End Select
 
         ElseIf vpossession And zone = 3 Or Not vpossession And zone = 6 Then
-            Select Case freekidk
+            Select Case resultroll
                 Case 1 To 2
                     IDKresult = "PASS0"
                 Case Else
@@ -94,7 +94,7 @@ Partial Public Class Form2
             End Select
 
         ElseIf vpossession And zone = 4 Or Not vpossession And zone = 5 Then
-            Select Case freekidk
+            Select Case resultroll
                 Case 1 To 3
                     IDKresult = "PASS0"
                 Case Else
@@ -102,7 +102,7 @@ Partial Public Class Form2
             End Select
 
         ElseIf vpossession And zone = 5 Or Not vpossession And zone = 4 Then
-            Select Case freekidk
+            Select Case resultroll
                 Case 1 To 4
                     IDKresult = "PASS0"
                 Case Else
@@ -110,7 +110,7 @@ Partial Public Class Form2
             End Select
 
         ElseIf vpossession And zone = 6 Or Not vpossession And zone = 3 Then
-            Select Case freekidk
+            Select Case resultroll
                 Case 6
                     IDKresult = "PASS1"
                 Case Else
@@ -145,19 +145,19 @@ Partial Public Class Form2
     ''' NEXTBUTTON.
     ''' </summary>
     Sub dk()
-        Dim angryred, aispotato, rosebud, bluntdram, freekidk As Integer
+        Dim hkickerrow, vattackerrow, vkickerrow, hattackerrow, vdefenderrow As Integer
 
         ' Any name starting with "-" triggers a redraw here, like the check in idk.
         If assistor1 Like "-*" Then
             If vpossession Then
                 While assistor1.Substring(0, 1) = "-"
-                    rosebud = Dice.Next(1, 11)
-                    assistor1 = Visitorstarters(1, rosebud).Value
+                    vkickerrow = Dice.Next(1, 11)
+                    assistor1 = Visitorstarters(1, vkickerrow).Value
                 End While
             Else
                 While assistor1.Substring(0, 1) = "-"
-                    angryred = Dice.Next(1, 11)
-                    assistor1 = homestarters(1, angryred).Value
+                    hkickerrow = Dice.Next(1, 11)
+                    assistor1 = homestarters(1, hkickerrow).Value
                 End While
             End If
         End If
@@ -167,52 +167,52 @@ Partial Public Class Form2
 
         If vpossession Then
             While Not ((attacker <> assistor1) And (attacker.Substring(0, 1) <> "-"))
-                aispotato = Dice.Next(1, 11)
-                attacker = Visitorstarters(1, aispotato).Value
+                vattackerrow = Dice.Next(1, 11)
+                attacker = Visitorstarters(1, vattackerrow).Value
             End While
             While defender.Substring(0, 1) = "-"
-                Dim nvm = Dice.Next(1, 11)
-                defender = homestarters(1, nvm).Value
+                Dim hdefenderrow = Dice.Next(1, 11)
+                defender = homestarters(1, hdefenderrow).Value
             End While
         Else
             While Not ((attacker <> assistor1) And (attacker.Substring(0, 1) <> "-"))
-                bluntdram = Dice.Next(1, 11)
-                attacker = homestarters(1, bluntdram).Value
+                hattackerrow = Dice.Next(1, 11)
+                attacker = homestarters(1, hattackerrow).Value
             End While
             While defender.Substring(0, 1) = "-"
-                freekidk = Dice.Next(1, 11)
-                defender = Visitorstarters(1, freekidk).Value
+                vdefenderrow = Dice.Next(1, 11)
+                defender = Visitorstarters(1, vdefenderrow).Value
             End While
         End If
 
-        Dim potato = Dice.Next(1, 7)
+        Dim resultroll = Dice.Next(1, 7)
 
         If vpossession And zone = 1 Or Not vpossession And zone = 8 Then
             DFKresult = "PASS1"
 
         ElseIf vpossession And zone = 2 Or Not vpossession And zone = 7 Then
-            If potato = 1 Then
+            If resultroll = 1 Then
                 DFKresult = "PASS2"
             Else
                 DFKresult = "PASS1"
             End If
 
         ElseIf vpossession And zone = 3 Or Not vpossession And zone = 6 Then
-            If potato <= 2 Then
+            If resultroll <= 2 Then
                 DFKresult = "PASS2"
             Else
                 DFKresult = "PASS1"
             End If
 
         ElseIf vpossession And zone = 4 Or Not vpossession And zone = 5 Then
-            If potato <= 3 Then
+            If resultroll <= 3 Then
                 DFKresult = "PASS2"
             Else
                 DFKresult = "PASS1"
             End If
 
         ElseIf vpossession And zone = 5 Or Not vpossession And zone = 4 Then
-            If potato <= 4 Then
+            If resultroll <= 4 Then
                 DFKresult = "PASS2"
             Else
                 DFKresult = "PASS1"
@@ -220,23 +220,23 @@ Partial Public Class Form2
 
         ElseIf vpossession And zone = 6 Or Not vpossession And zone = 3 Then
             ' Rolls 1-2 give SHOT, 3-4 give PASS2 and 5-6 give PASS1.
-            If potato < 3 Then
+            If resultroll < 3 Then
                 DFKresult = "SHOT"
-            ElseIf potato > 4 Then
+            ElseIf resultroll > 4 Then
                 DFKresult = "PASS1"
             Else
                 DFKresult = "PASS2"
             End If
 
         ElseIf vpossession And zone = 7 Or Not vpossession And zone = 2 Then
-            If potato <= 5 Then
+            If resultroll <= 5 Then
                 DFKresult = "SHOT"
             Else
                 DFKresult = "PASS1"
             End If
 
         Else
-            If potato <= 5 Then
+            If resultroll <= 5 Then
                 DFKresult = "SHOT"
             Else
                 DFKresult = "PK"
