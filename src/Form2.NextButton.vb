@@ -257,7 +257,7 @@ Partial Public Class Form2
             refstoppage = refstoppage + 1
             Dim starteroff As String
             Dim subin As String
-            Dim subway As String
+            Dim subkeeper As String
             Dim subrating As String
             soundhorn()
             ' The injured keeper is row 0 of the side in possession. The replacement always
@@ -265,9 +265,9 @@ Partial Public Class Form2
             If vpossession = True Then
                 starteroff = Visitorstarters.Item(1, 0).Value
                 subin = Visitorstarters.Item(2, 0).Value
-                subway = Visitorbench.Item(1, 5).Value
+                subkeeper = Visitorbench.Item(1, 5).Value
                 subrating = Visitorbench.Item(2, 5).Value
-                pbp.Text = subway & " races out onto the field..."
+                pbp.Text = subkeeper & " races out onto the field..."
                 ' The remaining-substitutions label serves as the counter. It steps down from
                 ' 6 to 0 by exact text match and is left unchanged at 0 or any other text.
                 If vsubstitutes.Text = "Substitutions remaining: 6" Then
@@ -284,11 +284,11 @@ Partial Public Class Form2
                     vsubstitutes.Text = "Substitutions remaining: 0"
                 Else
                 End If
-                Visitorstarters.Item(1, 0).Value = subway
+                Visitorstarters.Item(1, 0).Value = subkeeper
                 ' The removed keeper goes into bench row 5 with a leading "-" and strikeout,
                 ' so that row reads as used. Column 3 is set to "-" as well.
                 Visitorbench.Item(1, 5).Value = "-" & starteroff
-                Visitorstarters.Item(1, 0).Value = subway
+                Visitorstarters.Item(1, 0).Value = subkeeper
                 Visitorstarters.Item(2, 0).Value = subrating
                 Visitorbench.Item(1, 5).Style.Font = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
                 Visitorbench.Item(3, 5).Value = "-"
@@ -297,9 +297,9 @@ Partial Public Class Form2
             Else
                 starteroff = homestarters.Item(1, 0).Value
                 subin = homestarters.Item(2, 0).Value
-                subway = homebench.Item(1, 5).Value
+                subkeeper = homebench.Item(1, 5).Value
                 subrating = homebench.Item(2, 5).Value
-                pbp.Text = subway & " races out onto the field..."
+                pbp.Text = subkeeper & " races out onto the field..."
                 If hsubstitutes.Text = "Substitutions remaining: 6" Then
                     hsubstitutes.Text = "Substitutions remaining: 5"
                 ElseIf hsubstitutes.Text = "Substitutions remaining: 5" Then
@@ -314,9 +314,9 @@ Partial Public Class Form2
                     hsubstitutes.Text = "Substitutions remaining: 0"
                 Else
                 End If
-                homestarters.Item(1, 0).Value = subway
+                homestarters.Item(1, 0).Value = subkeeper
                 homebench.Item(1, 5).Value = "-" & starteroff
-                homestarters.Item(1, 0).Value = subway
+                homestarters.Item(1, 0).Value = subkeeper
                 homestarters.Item(2, 0).Value = subrating
                 homebench.Item(1, 5).Style.Font = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
                 homebench.Item(3, 5).Value = "-"
@@ -472,9 +472,9 @@ Partial Public Class Form2
                 ' an available player in its rows; the receiver loop needs one besides the
                 ' thrower.
                 While assistor1.Substring(0, 1) = "-"
-                    Dim teaminage As Integer
-                    teaminage = Dice.Next(1, 9)
-                    assistor1 = Visitorstarters.Item(1, teaminage).Value
+                    Dim throwerrow As Integer
+                    throwerrow = Dice.Next(1, 9)
+                    assistor1 = Visitorstarters.Item(1, throwerrow).Value
                 End While
                 While attacker.Substring(0, 1) = "-" Or attacker = assistor1
                     Dim roll As Integer
@@ -488,9 +488,9 @@ Partial Public Class Form2
                 End While
             Else
                 While assistor1.Substring(0, 1) = "-"
-                    Dim teaminage As Integer
-                    teaminage = Dice.Next(1, 9)
-                    assistor1 = homestarters.Item(1, teaminage).Value
+                    Dim throwerrow As Integer
+                    throwerrow = Dice.Next(1, 9)
+                    assistor1 = homestarters.Item(1, throwerrow).Value
                 End While
                 While attacker.Substring(0, 1) = "-" Or attacker = assistor1
                     Dim roll As Integer

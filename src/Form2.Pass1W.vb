@@ -1166,13 +1166,13 @@ Partial Public Class Form2
                 shooth.Visible = False
                 shootv.Visible = False
 
-                ' ufo runs from 1 to 100. Values 25 to 100 (76 in 100) are a knock that only gives
+                ' injuryroll runs from 1 to 100. Values 25 to 100 (76 in 100) are a knock that only gives
                 ' a free kick. Values 1 to 24 (24 in 100) injure a player, who is marked out of
                 ' the line-up and brings up the substitution handling. rollb 34 hurts the
                 ' defender, and 35 hurts the attacker.
-                Dim ufo As Integer = Dice.Next(1, 101)
+                Dim injuryroll As Integer = Dice.Next(1, 101)
                 If rollb = 34 Then
-                    If ufo > 24 Then
+                    If injuryroll > 24 Then
                         soundshortwhistle()
                         pbp.Text = assistor1 & " passes to " & attacker & ", who gets tangled with " & defender & ", and they both go down! " & defender & " is slow to get up, but will play on.  The ref orders a free kick."
                         pbp.Refresh()
@@ -1357,7 +1357,7 @@ Partial Public Class Form2
                         End If
                     End If
                 Else
-                    If ufo > 24 Then
+                    If injuryroll > 24 Then
                         soundshortwhistle()
                         pbp.Text = assistor1 & " passes to " & attacker & ", who gets tangled with " & defender & ", and they both go down! " & attacker & " is slow to get up, but will play on. The ref orders a free kick."
                         pbp.Refresh()

@@ -88,7 +88,7 @@ Partial Public Class Form2
         Dim pa As Integer = 5
         Dim dice4 As Integer
         Dim s As Integer = 1
-        Dim strongg As Boolean = False
+        Dim shootnow As Boolean = False
         Dim eff2 As New Decimal
         Dim sogav As New Decimal
         Dim limit As Integer
@@ -133,48 +133,48 @@ Partial Public Class Form2
                 If zone = 6 Then
                     problem1 = 5 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 ElseIf zone = 7 Then
                     problem1 = 40 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case -1
                 If zone = 6 Then
                     problem1 = 7 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 ElseIf zone = 7 Then
                     problem1 = 50 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case 0
                 If zone = 6 Then
                     problem1 = 10 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 ElseIf zone = 7 Then
                     problem1 = 60 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case 1
                 If zone = 6 Then
                     problem1 = 5 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 ElseIf zone = 7 Then
                     problem1 = 40 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             ' Leading by two can only shoot from zone 7. Leading by three or more never shoots
@@ -183,7 +183,7 @@ Partial Public Class Form2
                 If zone = 7 Then
                     problem1 = 10 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case 3 To 10000
@@ -192,11 +192,11 @@ Partial Public Class Form2
         ' The accuracy check applies only to zone 6 shots, and only after more than 4 shots. A
         ' shots-on-target ratio below 0.3 cancels the shot. For example, 1 of 5 on target is 0.2,
         ' so the shot is cancelled.
-        If strongg = True And zone = 6 Then
+        If shootnow = True And zone = 6 Then
             If vshots > 4 Then
                 eff2 = vsog / vshots
                 If eff2 < 0.3 Then
-                    strongg = False
+                    shootnow = False
                 End If
             End If
         End If
@@ -207,13 +207,13 @@ Partial Public Class Form2
         If Label2.Visible = True Then
             If vscore <= hscore Then
                 If timediff < 3 Then
-                    strongg = True
+                    shootnow = True
                 End If
             End If
         End If
 
-        If strongg = True Then
-            strongg = False
+        If shootnow = True Then
+            shootnow = False
             ' Disabled before the pause so NEXTBUTTON cannot be pressed while the shot is pending.
             NEXTBUTTON.Enabled = False
             Call Delay(speeed * 4)
@@ -232,7 +232,7 @@ Partial Public Class Form2
         Dim pa As Integer = 5
         Dim dice4 As Integer
         Dim s As Integer = 1
-        Dim strongg As Boolean = False
+        Dim shootnow As Boolean = False
         Dim eff2 As New Decimal
         Dim sogav As New Decimal
         Dim limit As Integer
@@ -269,65 +269,65 @@ Partial Public Class Form2
                 If zone = 3 Then
                     problem1 = 5 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 ElseIf zone = 2 Then
                     problem1 = 40 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case -1
                 If zone = 3 Then
                     problem1 = 7 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 ElseIf zone = 2 Then
                     problem1 = 50 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case 0
                 If zone = 3 Then
                     problem1 = 10 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 ElseIf zone = 2 Then
                     problem1 = 60 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case 1
                 If zone = 3 Then
                     problem1 = 5 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 ElseIf zone = 2 Then
                     problem1 = 40 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case 2
                 If zone = 2 Then
                     problem1 = 10 + (5 * pa)
                     If dice4 < problem1 Then
-                        strongg = True
+                        shootnow = True
                     End If
                 End If
             Case 3 To 10000
         End Select
         ' Only zone 3 shots are subject to the accuracy check.
-        If strongg = True And zone = 3 Then
+        If shootnow = True And zone = 3 Then
             If hshots > 4 Then
                 eff2 = hsog / hshots
                 If eff2 < 0.3 Then
-                    strongg = False
+                    shootnow = False
                 End If
             End If
         End If
@@ -337,13 +337,13 @@ Partial Public Class Form2
             ' hscore for the visitors.
             If vscore >= hscore Then
                 If timediff < 3 Then
-                    strongg = True
+                    shootnow = True
                 End If
             End If
         End If
 
-        If strongg = True Then
-            strongg = False
+        If shootnow = True Then
+            shootnow = False
             NEXTBUTTON.Enabled = False
             Call Delay(speeed * 4)
             Call shooth_Click(Nothing, Nothing)
