@@ -7,28 +7,21 @@ Partial Public Class Form2
     ''' HIGH, WIDE or AUTOGOAL, including an empty shottype, goes to the on-net roll at the end.
     ''' </summary>
     Sub checkshot()
-        Dim defense, attack As Integer
+        Dim defense As Integer
         Dim posit As String
         Dim assistortext As Integer
-        Dim momentumbonus As Integer
         Dim shottype As String
         Dim positrand As Integer
-        Dim offensestatbonus As Integer
         Dim dice10 As Integer
-        Dim dice1, dice4 As Integer
         Dim savergroup, savervalue As Integer
-        Dim crossbarnearfar As Integer
         Dim injuryrand As Integer
         Dim autogoal As Integer
         Dim injuredtext As String
-        Dim subsremaining As Integer
         Dim assistorgroup As String
         Dim savingplayer As String
         Dim numberplayer As Integer
         Dim shotbox, shotquality As Integer
-        Dim shotcrossbar, shotdeflect As Integer
-        Dim offensebenchstatbonus As Integer
-        Dim injurygroup As Integer
+        Dim shotcrossbar As Integer
         Dim assistorgroup2 As Integer
         Dim assistorgroup3 As String
         Dim attackerslot, reboundslot As Integer

@@ -11,7 +11,6 @@ Partial Public Class Form2
     ''' shot or substitution.
     ''' </summary>
     Sub clockmotion()
-        Dim ua, ub As Integer
         clockrun = False
         ' Label2 doubles as the stoppage-time switch. While it is hidden, each call adds one
         ' regular minute. Once a period's last minute has shown it, calls add stoppage minutes

@@ -193,7 +193,7 @@ Partial Public Class Form2
         ElseIf startattack = True Then
             startattack = False
             If vpossession = True Then
-                Dim unit As Integer : Dim mod2unit As Integer : Dim closing As String = "-"
+                Dim closing As String = "-"
                 ' Dice.Next(2, 8) yields 2 to 7, so d1 covers rows 1 to 6. The loop repeats
                 ' until it draws an available player other than the kick-off taker. closing
                 ' starts as "-" to force the first draw. If rows 1 to 6 hold no such player,
@@ -210,7 +210,7 @@ Partial Public Class Form2
                 assistor1 = attacker
                 zone = 4
             Else
-                Dim unit As Integer : Dim mod2unit As Integer : Dim closing As String = "-"
+                Dim closing As String = "-"
                 While closing = "-" Or attacker = starter
                     Dim roll As Integer
                     Dim d1 As Integer
@@ -256,7 +256,6 @@ Partial Public Class Form2
             goalieisinjured = False
             refstoppage = refstoppage + 1
             Dim starteroff As String
-            Dim subin As String
             Dim subkeeper As String
             Dim subrating As String
             soundhorn()
@@ -264,7 +263,6 @@ Partial Public Class Form2
             ' comes from bench row 5.
             If vpossession = True Then
                 starteroff = Visitorstarters.Item(1, 0).Value
-                subin = Visitorstarters.Item(2, 0).Value
                 subkeeper = Visitorbench.Item(1, 5).Value
                 subrating = Visitorbench.Item(2, 5).Value
                 pbp.Text = subkeeper & " races out onto the field..."
@@ -296,7 +294,6 @@ Partial Public Class Form2
 
             Else
                 starteroff = homestarters.Item(1, 0).Value
-                subin = homestarters.Item(2, 0).Value
                 subkeeper = homebench.Item(1, 5).Value
                 subrating = homebench.Item(2, 5).Value
                 pbp.Text = subkeeper & " races out onto the field..."
@@ -390,7 +387,6 @@ Partial Public Class Form2
                         Dim n As Integer = -1
                         Dim g As Integer = -1
                         Dim p As String = ""
-                        Dim i As Integer
                         Dim o As Integer = -1
                         Dim j As Integer = 10
                         ' Scans rows 10 down to 2 for the highest column-2 rating among
@@ -432,7 +428,6 @@ Partial Public Class Form2
                         Dim n As Integer = -1
                         Dim g As Integer = -1
                         Dim p As String = ""
-                        Dim i As Integer
                         Dim o As Integer = -1
                         Dim j As Integer = 10
                         ' Same automatic pick as for the visitors: highest column-2 rating
@@ -503,7 +498,7 @@ Partial Public Class Form2
                     defender = Visitorstarters.Item(1, roll).Value
                 End While
             End If
-            Dim j As Integer : Dim k As Integer : Dim l As Integer : Dim dice1 As Integer
+            Dim dice1 As Integer
             ' dice1 runs from 1 to 10. Results 1 to 7 (70%) keep the ball with the receiver.
             ' Results 8 to 10 (30%) give the ball and assistor1 to the challenger.
             dice1 = Dice.Next(1, 11)
@@ -549,7 +544,6 @@ Partial Public Class Form2
                     Dim n As Integer = -1
                     Dim g As Integer = -1
                     Dim p As String = ""
-                    Dim i As Integer
                     Dim o As Integer = -1
                     Dim j As Integer = 10
                     ' Same automatic taker pick as in the free-kick penalty path: rows 10 down
@@ -578,7 +572,6 @@ Partial Public Class Form2
                     Dim n As Integer = -1
                     Dim g As Integer = -1
                     Dim p As String = ""
-                    Dim i As Integer
                     Dim o As Integer = -1
                     Dim j As Integer = 10
                     While j <> 1
@@ -1150,7 +1143,7 @@ Partial Public Class Form2
             PKSHOOTTIME()
 
         ElseIf pkwalkup = True Then
-            Dim pick As Integer : Dim teamselected As Integer : Dim rowspot As Integer
+            Dim pick As Integer : Dim rowspot As Integer
             pick = Dice.Next(1, 5)
             If vpossession = True Then
                 rowspot = Visitorstarters.CurrentRow.Index

@@ -10,10 +10,8 @@ Partial Public Class Form2
     ''' clock and restart flags are updated to match.
     ''' </summary>
     Sub PASS2action()
-        Dim shootscale As Integer
         Dim u As String
         Dim v As String
-        Dim y As Integer
 
         ' After a free kick, the attacker and defender already set are kept. Otherwise
         ' nameattackerdefender picks them fresh for this pass.

@@ -12,9 +12,6 @@ Partial Public Class Form2
         ' The ten cases in each block cover exactly 1 to 10. A value outside that range would
         ' match no case, and the previous pbp text would be logged again as this shot.
         shootaction = Dice.Next(1, 11)
-        Dim distance As Integer
-        Dim random As Integer
-        Dim foulon As Integer
         ' Zone 6 uses long-range wording, zone 7 its own set, and every other zone the last set.
         ' Only the wording changes; nothing else depends on the zone here.
         If zone = 6 Then
@@ -89,9 +86,6 @@ Partial Public Class Form2
         NEXTBUTTON.Enabled = False
         Dim shootaction As Integer
         shootaction = Dice.Next(1, 11)
-        Dim distance As Integer
-        Dim random As Integer
-        Dim foulon As Integer
         If zone = 6 Then
 
 

@@ -91,7 +91,6 @@ Partial Public Class Form2
         Dim shootnow As Boolean = False
         Dim eff2 As New Decimal
         Dim sogav As New Decimal
-        Dim limit As Integer
         Dim timediff As Integer
         Dim problem1 As Integer
 
@@ -235,7 +234,6 @@ Partial Public Class Form2
         Dim shootnow As Boolean = False
         Dim eff2 As New Decimal
         Dim sogav As New Decimal
-        Dim limit As Integer
         Dim problem1 As Integer
         ' Matches assistor1 against column 1 of the 11 home starter rows. If none match, pa is 0.
         If assistor1 = homestarters.Item(1, 0).Value Then

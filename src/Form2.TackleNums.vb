@@ -15,8 +15,6 @@ Partial Public Class Form2
         nameattackerdefender()
 
         ' Define local variables
-        Dim tackler As Integer
-        Dim defdice As Integer
         ' pbproll selects one of five lines in whichever zone block applies. The Select Case
         ' statements only handle 1 to 5.
         Dim pbproll As Integer
