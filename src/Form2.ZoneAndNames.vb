@@ -68,7 +68,7 @@ Partial Public Class Form2
     Sub nameattackerdefender()
 
         Dim patt, startdef As Integer
-        Dim attstartsign, defstartsign, defstartsign2 As String
+        Dim attstartsign, defstartsign, attstartsign2 As String
 
         Select Case attacker.ToString
             Case "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11"
@@ -126,9 +126,9 @@ Partial Public Class Form2
 
                     ' A leading "-" marks an unavailable player, shown as a single space. This
                     ' also catches an unavailable row 4 fallback.
-                    defstartsign2 = attacker.Substring(0, 1)
+                    attstartsign2 = attacker.Substring(0, 1)
 
-                    If defstartsign2 = "-" Then
+                    If attstartsign2 = "-" Then
                         attacker = " "
                     End If
 
@@ -186,9 +186,9 @@ Partial Public Class Form2
                     End If
 
 
-                    defstartsign2 = attacker.Substring(0, 1)
+                    attstartsign2 = attacker.Substring(0, 1)
 
-                    If defstartsign2 = "-" Then
+                    If attstartsign2 = "-" Then
                         attacker = " "
                     End If
 
