@@ -1166,9 +1166,9 @@ Partial Public Class Form2
                 shooth.Visible = False
                 shootv.Visible = False
 
-                ' injuryroll runs from 1 to 100. Values 25 to 100 (76 in 100) are a knock that only gives
-                ' a free kick. Values 1 to 24 (24 in 100) injure a player, who is marked out of
-                ' the line-up and brings up the substitution handling. rollb 34 hurts the
+                ' injuryroll runs from 1 to 100. Values 25 to 100 (76 in 100) are a knock that only
+                ' gives a free kick. Values 1 to 24 (24 in 100) injure a player, who is marked out
+                ' of the line-up and brings up the substitution handling. rollb 34 hurts the
                 ' defender, and 35 hurts the attacker.
                 Dim injuryroll As Integer = Dice.Next(1, 101)
                 If rollb = 34 Then
