@@ -35,6 +35,8 @@ Partial Public Class Form2
                     Else
                         FACtype = "PASS1"
                     End If
+                    attacker = "11"
+                    defender = "3"
                 Case 3
                     FACtype = "PASS1"
                     attacker = "11"

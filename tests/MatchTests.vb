@@ -15,6 +15,35 @@ Public Class MatchTests
                     End Try
                 End Sub)
     End Sub
+
+    ''' <summary>Every play roll comes up 2; other rolls stay random.</summary>
+    Private Class RollOfTwo
+        Inherits Random
+        Public Overrides Function [Next](minValue As Integer, maxValue As Integer) As Integer
+            Return If(minValue = 1 And maxValue = 101, 2, MyBase.Next(minValue, maxValue))
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub APlayRollOfTwoNamesItsOwnAttackerAndDefender()
+        App.Run(Sub()
+                    Dim game = Match.Start(False, False)
+                    Try
+                        ' The previous play's pair, and the visitors with the ball past midfield.
+                        GoalProSoccer.Module1.attacker = "5"
+                        GoalProSoccer.Module1.defender = "9"
+                        GoalProSoccer.Module1.zone = 6
+                        GoalProSoccer.Module1.vpossession = True
+                        GoalProSoccer.Module1.Dice = New RollOfTwo()
+                        game.FACAction()
+                        Assert.Equal("11", GoalProSoccer.Module1.attacker)
+                        Assert.Equal("3", GoalProSoccer.Module1.defender)
+                    Finally
+                        GoalProSoccer.Module1.Dice = New Random()
+                        Match.Leave(game)
+                    End Try
+                End Sub)
+    End Sub
 End Class
 
 Public Class ExtraTimeTests
