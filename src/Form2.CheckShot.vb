@@ -990,11 +990,10 @@ Partial Public Class Form2
                     End If
 
                     ' The keeper stays on if the roll is above 17, if the defending side's bench
-                    ' slot 5 name starts with "-", or if either side's label reads exactly
-                    ' "Substitutions remaining: 0". The test compares label text, so changing that
-                    ' wording changes this rule. The bench name must not be empty, because
-                    ' Substring(0, 1) throws on an empty string.
-                    If injuryrand > 17 Or injuredtext.Substring(0, 1) = "-" Or hsubstitutes.Text = "Substitutions remaining: 0" Or vsubstitutes.Text = "Substitutions remaining: 0" Then
+                    ' slot 5 name starts with "-" or is empty (no backup keeper), or if either
+                    ' side's label reads exactly "Substitutions remaining: 0". The test compares
+                    ' label text, so changing that wording changes this rule.
+                    If injuryrand > 17 Or Microsoft.VisualBasic.Left(injuredtext, 1) = "-" Or injuredtext = "" Or hsubstitutes.Text = "Substitutions remaining: 0" Or vsubstitutes.Text = "Substitutions remaining: 0" Then
                         ' When the keeper is uninjured this is an ordinary save: it is counted for
                         ' both sides, the ball goes to the keeper's side and savekick is set.
                         soundhomePKgoal()

@@ -12,9 +12,8 @@ Partial Public Class Form2
         HFWD1 = "-" : HFWD2 = "-" : HFWD3 = "-" : HFWD4 = "-" : HFWD5 = "-"
         ' The bench is read as five rows, 0 to 4. In each row, field 0 holds a position code,
         ' field 1 a name and field 2 a rating. A row is skipped when its name starts with "-" or a
-        ' space, and only the first character is checked. An empty name makes Substring(0, 1)
-        ' throw, so each name cell needs at least one character.
-        If homebench(1, 0).Value.substring(0, 1) <> "-" And homebench(1, 0).Value.substring(0, 1) <> " " Then
+        ' space, or is empty (an unfilled bench slot).
+        If Microsoft.VisualBasic.Left(homebench(1, 0).Value, 1) <> "-" And Microsoft.VisualBasic.Left(homebench(1, 0).Value, 1) <> " " And homebench(1, 0).Value <> "" Then
             ' Row 0 is always placed first, so it goes straight into slot 1 of each line it covers
             ' and no rating is read. Row 0's rating is only read later, when another row is
             ' compared with it. An "M-D" entry lands in both the defence and the midfield line.
@@ -34,7 +33,7 @@ Partial Public Class Form2
         End If
         ' At this point, each line holds at most row 0, in slot 1. So when slot 1 is taken, its
         ' occupant must be row 0, and row 0's rating is used without checking the name.
-        If homebench(1, 1).Value.substring(0, 1) <> "-" And homebench(1, 1).Value.substring(0, 1) <> " " Then
+        If Microsoft.VisualBasic.Left(homebench(1, 1).Value, 1) <> "-" And Microsoft.VisualBasic.Left(homebench(1, 1).Value, 1) <> " " And homebench(1, 1).Value <> "" Then
             ' The slot lists hold names only, not ratings. Every comparison in this method gets a
             ' rating back by working out which bench row a slot's name came from.
             If homebench(0, 1).Value = "DEF" Or homebench(0, 1).Value = "M-D" Then
@@ -77,7 +76,7 @@ Partial Public Class Form2
         ' From row 2 onward, slot 1 may hold row 0 or row 1. The occupant is identified by
         ' matching its name against field 1 of the earlier rows. If two rows share a name, the
         ' first branch whose name matches decides which rating is used.
-        If homebench(1, 2).Value.substring(0, 1) <> "-" And homebench(1, 2).Value.substring(0, 1) <> " " Then
+        If Microsoft.VisualBasic.Left(homebench(1, 2).Value, 1) <> "-" And Microsoft.VisualBasic.Left(homebench(1, 2).Value, 1) <> " " And homebench(1, 2).Value <> "" Then
             If homebench(0, 2).Value = "DEF" Or homebench(0, 2).Value = "M-D" Then
                 ' Slots always fill from slot 1 downward with no gaps. Checking slots 1 and 2 is
                 ' enough to know how many earlier rows are in this line.
@@ -222,7 +221,7 @@ Partial Public Class Form2
         End If
         ' Row 3 can meet up to three earlier players in one line. The cases below are split by how
         ' many slots are filled, from none to three.
-        If homebench(1, 3).Value.substring(0, 1) <> "-" And homebench(1, 3).Value.substring(0, 1) <> " " Then
+        If Microsoft.VisualBasic.Left(homebench(1, 3).Value, 1) <> "-" And Microsoft.VisualBasic.Left(homebench(1, 3).Value, 1) <> " " And homebench(1, 3).Value <> "" Then
             If homebench(0, 3).Value = "DEF" Or homebench(0, 3).Value = "M-D" Then
                 ' All three slots must be empty here, and only three are checked because slot 4
                 ' cannot be filled before row 3 is placed.
@@ -544,7 +543,7 @@ Partial Public Class Form2
         End If
         ' Row 4 is the last row and can meet up to four earlier players in one line. Slot 5 is
         ' only ever written in this block. It fills only when all five rows cover the same line.
-        If homebench(1, 4).Value.substring(0, 1) <> "-" And homebench(1, 4).Value.substring(0, 1) <> " " Then
+        If Microsoft.VisualBasic.Left(homebench(1, 4).Value, 1) <> "-" And Microsoft.VisualBasic.Left(homebench(1, 4).Value, 1) <> " " And homebench(1, 4).Value <> "" Then
             If homebench(0, 4).Value = "DEF" Or homebench(0, 4).Value = "M-D" Then
                 ' All four slots empty means no earlier row covers this line, so row 4 goes
                 ' straight to slot 1.

@@ -542,11 +542,10 @@ Partial Public Class Form2
         Dim checkneeded As String
 
         ' A leading "-" in a bench player's column 1 strikes through that one cell; column 1 of
-        ' the starters is never checked. Substring(0, 1) needs at least one character. An empty
-        ' value throws ArgumentOutOfRangeException, and a Nothing value fails before the test is
-        ' reached.
-        checkneeded = homebench(1, 0).Value.Substring(0, 1)
-        checkstring = checkneeded.Substring(0, 1)
+        ' the starters is never checked. Left gives "" for an empty bench slot, which is left as
+        ' it is.
+        checkneeded = Microsoft.VisualBasic.Left(homebench(1, 0).Value, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             ' Microsoft Sans Serif at 8.25 points matches the stock Windows Forms default font, so
             ' a struck cell differs only by the line through it.
@@ -557,7 +556,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = homebench(1, 1).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             homebench(1, 1).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -566,7 +565,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = homebench(1, 2).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             homebench(1, 2).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -575,7 +574,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = homebench(1, 3).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             homebench(1, 3).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -584,7 +583,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = homebench(1, 4).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             homebench(1, 4).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -593,7 +592,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = homebench(1, 5).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             homebench(1, 5).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -1075,9 +1074,9 @@ Partial Public Class Form2
         Visitorstarters.ClearSelection()
 
         ' The rule is the same as for the home bench: a leading "-" in column 1 strikes that cell
-        ' through, and each value must be at least one character long.
-        checkneeded = Visitorbench(1, 0).Value.Substring(0, 1)
-        checkstring = checkneeded.Substring(0, 1)
+        ' through, and an empty slot is left as it is.
+        checkneeded = Microsoft.VisualBasic.Left(Visitorbench(1, 0).Value, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             Visitorbench(1, 0).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -1086,7 +1085,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = Visitorbench(1, 1).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             Visitorbench(1, 1).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -1095,7 +1094,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = Visitorbench(1, 2).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             Visitorbench(1, 2).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -1104,7 +1103,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = Visitorbench(1, 3).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             Visitorbench(1, 3).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -1113,7 +1112,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = Visitorbench(1, 4).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             Visitorbench(1, 4).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 
@@ -1122,7 +1121,7 @@ Partial Public Class Form2
         End If
 
         checkneeded = Visitorbench(1, 5).Value
-        checkstring = checkneeded.Substring(0, 1)
+        checkstring = Microsoft.VisualBasic.Left(checkneeded, 1)
         If checkstring = "-" Then
             Visitorbench(1, 5).Style.Font = New System.Drawing.Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
 

@@ -419,14 +419,16 @@ Partial Public Class Form2
             SW.WriteLine("GOALS" & vbTab & "CARDS")
 
             ' Bench rows 0 to 4 use the same line layout and "-" marker handling as the starters.
+            ' Their name test reads the first character with Left, so a slot left unfilled (an
+            ' empty name) is written with an empty name instead of stopping the report.
             If Visitorbench.Item(3, 0).Value.substring(0, 1) = "-" Then
-                If Visitorbench.Item(1, 0).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 0).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 0).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 0).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 0).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 0).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 0).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 0).Value.ToString)
                 End If
             Else
-                If Visitorbench.Item(1, 0).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 0).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 0).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 0).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 0).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 0).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 0).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 0).Value.ToString)
@@ -434,13 +436,13 @@ Partial Public Class Form2
             End If
 
             If Visitorbench.Item(3, 1).Value.substring(0, 1) = "-" Then
-                If Visitorbench.Item(1, 1).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 1).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 1).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 1).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 1).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 1).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 1).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 1).Value.ToString)
                 End If
             Else
-                If Visitorbench.Item(1, 1).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 1).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 1).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 1).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 1).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 1).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 1).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 1).Value.ToString)
@@ -448,13 +450,13 @@ Partial Public Class Form2
             End If
 
             If Visitorbench.Item(3, 2).Value.substring(0, 1) = "-" Then
-                If Visitorbench.Item(1, 2).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 2).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 2).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 2).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 2).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 2).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 2).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 2).Value.ToString)
                 End If
             Else
-                If Visitorbench.Item(1, 2).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 2).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 2).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 2).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 2).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 2).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 2).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 2).Value.ToString)
@@ -462,13 +464,13 @@ Partial Public Class Form2
             End If
 
             If Visitorbench.Item(3, 3).Value.substring(0, 1) = "-" Then
-                If Visitorbench.Item(1, 3).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 3).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 3).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 3).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 3).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 3).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 3).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 3).Value.ToString)
                 End If
             Else
-                If Visitorbench.Item(1, 3).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 3).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 3).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 3).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 3).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 3).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 3).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 3).Value.ToString)
@@ -476,13 +478,13 @@ Partial Public Class Form2
             End If
 
             If Visitorbench.Item(3, 4).Value.substring(0, 1) = "-" Then
-                If Visitorbench.Item(1, 4).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 4).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 4).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 4).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 4).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 4).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 4).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench.Item(1, 4).Value.ToString)
                 End If
             Else
-                If Visitorbench.Item(1, 4).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 4).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench.Item(4, 4).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 4).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 4).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench.Item(4, 4).Value.ToString & "  " & vbTab & "  " & Visitorbench.Item(3, 4).Value.ToString & "  " & vbTab & Visitorbench.Item(1, 4).Value.ToString)
@@ -491,7 +493,7 @@ Partial Public Class Form2
 
             ' Row 5 of the bench grid is the bench goalkeeper. Like the starting goalkeeper, only
             ' the name is printed, the marker is dropped, and " (GK)" is added.
-            If Visitorbench.Item(1, 5).Value.substring(0, 1) = "-" Then
+            If Microsoft.VisualBasic.Left(Visitorbench.Item(1, 5).Value, 1) = "-" Then
                 SW.WriteLine("     " & vbTab & "     " & vbTab & Visitorbench.Item(1, 5).Value.Remove(0, 1).ToString & " (GK)")
             Else
                 SW.WriteLine("     " & vbTab & "     " & vbTab & Visitorbench.Item(1, 5).Value.ToString & " (GK)")
@@ -659,13 +661,13 @@ Partial Public Class Form2
 
             ' Home bench rows 0 to 4 rely on the padding above for column 3.
             If homebench.Item(3, 0).Value.substring(0, 1) = "-" Then
-                If homebench.Item(1, 0).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 0).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 0).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 0).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 0).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 0).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 0).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 0).Value.ToString)
                 End If
             Else
-                If homebench.Item(1, 0).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 0).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 0).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 0).Value.ToString & "  " & vbTab & homebench.Item(1, 0).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 0).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 0).Value.ToString & "  " & vbTab & homebench.Item(1, 0).Value.ToString)
@@ -673,13 +675,13 @@ Partial Public Class Form2
             End If
 
             If homebench.Item(3, 1).Value.substring(0, 1) = "-" Then
-                If homebench.Item(1, 1).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 1).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 1).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 1).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 1).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 1).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 1).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 1).Value.ToString)
                 End If
             Else
-                If homebench.Item(1, 1).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 1).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 1).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 1).Value.ToString & "  " & vbTab & homebench.Item(1, 1).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 1).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 1).Value.ToString & "  " & vbTab & homebench.Item(1, 1).Value.ToString)
@@ -687,13 +689,13 @@ Partial Public Class Form2
             End If
 
             If homebench.Item(3, 2).Value.substring(0, 1) = "-" Then
-                If homebench.Item(1, 2).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 2).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 2).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 2).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 2).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 2).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 2).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 2).Value.ToString)
                 End If
             Else
-                If homebench.Item(1, 2).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 2).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 2).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 2).Value.ToString & "  " & vbTab & homebench.Item(1, 2).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 2).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 2).Value.ToString & "  " & vbTab & homebench.Item(1, 2).Value.ToString)
@@ -701,13 +703,13 @@ Partial Public Class Form2
             End If
 
             If homebench.Item(3, 3).Value.substring(0, 1) = "-" Then
-                If homebench.Item(1, 3).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 3).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 3).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 3).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 3).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 3).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 3).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 3).Value.ToString)
                 End If
             Else
-                If homebench.Item(1, 3).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 3).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 3).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 3).Value.ToString & "  " & vbTab & homebench.Item(1, 3).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 3).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 3).Value.ToString & "  " & vbTab & homebench.Item(1, 3).Value.ToString)
@@ -715,13 +717,13 @@ Partial Public Class Form2
             End If
 
             If homebench.Item(3, 4).Value.substring(0, 1) = "-" Then
-                If homebench.Item(1, 4).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 4).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 4).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 4).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 4).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 4).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 4).Value.Remove(0, 1).ToString & "  " & vbTab & homebench.Item(1, 4).Value.ToString)
                 End If
             Else
-                If homebench.Item(1, 4).Value.substring(0, 1) = "-" Then
+                If Microsoft.VisualBasic.Left(homebench.Item(1, 4).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench.Item(4, 4).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 4).Value.ToString & "  " & vbTab & homebench.Item(1, 4).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench.Item(4, 4).Value.ToString & "  " & vbTab & "  " & homebench.Item(3, 4).Value.ToString & "  " & vbTab & homebench.Item(1, 4).Value.ToString)
@@ -729,7 +731,7 @@ Partial Public Class Form2
             End If
 
             ' Row 5 of the home bench is the bench goalkeeper, printed like the visitor one.
-            If homebench.Item(1, 5).Value.substring(0, 1) = "-" Then
+            If Microsoft.VisualBasic.Left(homebench.Item(1, 5).Value, 1) = "-" Then
                 SW.WriteLine("     " & vbTab & "     " & vbTab & homebench.Item(1, 5).Value.Remove(0, 1).ToString & " (GK)")
             Else
                 SW.WriteLine("     " & vbTab & "     " & vbTab & homebench.Item(1, 5).Value.ToString & " (GK)")

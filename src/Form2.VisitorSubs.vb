@@ -35,11 +35,10 @@ Partial Public Class Form2
         VFWD4 = "-"
         VFWD5 = "-"
 
-        ' Row 0 is left out of every list when its name starts with "-" or a space. VB's And
-        ' evaluates both operands, so Substring runs twice. An empty name string makes
-        ' Substring(0, 1) throw, so each name cell must hold at least one character. Row 0 needs
-        ' no rating comparison because all lists are still empty here.
-        If (Visitorbench.Item(1, 0).Value.substring(0, 1) <> "-") And (Visitorbench.Item(1, 0).Value.substring(0, 1) <> " ") Then
+        ' Row 0 is left out of every list when its name starts with "-" or a space, or is empty
+        ' (an unfilled bench slot). Row 0 needs no rating comparison because all lists are still
+        ' empty here.
+        If (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 0).Value, 1) <> "-") And (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 0).Value, 1) <> " ") And (Visitorbench.Item(1, 0).Value <> "") Then
             ' "M-D" counts for both defence and midfield, so one row can fill a slot in two lists.
             ' Any position text other than the five codes used here keeps the row out of all three
             ' lists.
@@ -59,7 +58,7 @@ Partial Public Class Form2
         End If
         ' Row 1 block. Before it, each list holds at most one name, and that name can only be row
         ' 0's.
-        If (Visitorbench.Item(1, 1).Value.substring(0, 1) <> "-") And (Visitorbench.Item(1, 1).Value.substring(0, 1) <> " ") Then
+        If (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 1).Value, 1) <> "-") And (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 1).Value, 1) <> " ") And (Visitorbench.Item(1, 1).Value <> "") Then
             If (Visitorbench.Item(0, 1).Value = "DEF") Or (Visitorbench.Item(0, 1).Value = "M-D") Then
                 ' An empty slot 1 means row 0 did not qualify for this list, so row 1 takes the
                 ' top without any comparison.
@@ -109,7 +108,7 @@ Partial Public Class Form2
 
         End If
         ' Row 2 block. Each list now holds zero, one or two names, drawn only from rows 0 and 1.
-        If (Visitorbench.Item(1, 2).Value.substring(0, 1) <> "-") And (Visitorbench.Item(1, 2).Value.substring(0, 1) <> " ") Then
+        If (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 2).Value, 1) <> "-") And (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 2).Value, 1) <> " ") And (Visitorbench.Item(1, 2).Value <> "") Then
             If (Visitorbench.Item(0, 2).Value = "DEF") Or (Visitorbench.Item(0, 2).Value = "M-D") Then
 
                 ' No earlier row qualified, so row 2 goes straight to slot 1.
@@ -262,7 +261,7 @@ Partial Public Class Form2
         End If
         ' Row 3 block. Each list holds up to three names from rows 0 to 2, so row 3 can reach at
         ' most slot 4.
-        If (Visitorbench.Item(1, 3).Value.substring(0, 1) <> "-") And (Visitorbench.Item(1, 3).Value.substring(0, 1) <> " ") Then
+        If (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 3).Value, 1) <> "-") And (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 3).Value, 1) <> " ") And (Visitorbench.Item(1, 3).Value <> "") Then
             If (Visitorbench.Item(0, 3).Value = "DEF") Or (Visitorbench.Item(0, 3).Value = "M-D") Then
 
                 ' No earlier row qualified for defence, so row 3 takes slot 1.
@@ -606,7 +605,7 @@ Partial Public Class Form2
         End If
         ' Row 4 block, the last row read. Each list holds up to four names from rows 0 to 3, so
         ' slot 5 can only ever be filled here. Rows past 4 are never read.
-        If (Visitorbench.Item(1, 4).Value.substring(0, 1) <> "-") And (Visitorbench.Item(1, 4).Value.substring(0, 1) <> " ") Then
+        If (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 4).Value, 1) <> "-") And (Microsoft.VisualBasic.Left(Visitorbench.Item(1, 4).Value, 1) <> " ") And (Visitorbench.Item(1, 4).Value <> "") Then
             If (Visitorbench.Item(0, 4).Value = "DEF") Or (Visitorbench.Item(0, 4).Value = "M-D") Then
 
                 ' No earlier row qualified for defence, so row 4 takes slot 1.

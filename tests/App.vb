@@ -117,9 +117,9 @@ End Module
 Public Module Match
 
     ''' <summary>Loads both teams, sets who controls each side, and presses ADVANCE TO GAME.</summary>
-    Public Function Start(visitorCpu As Boolean, homeCpu As Boolean) As GoalProSoccer.Form2
+    Public Function Start(visitorCpu As Boolean, homeCpu As Boolean, Optional visitorFile As String = "visitor.gps") As GoalProSoccer.Form2
         GoalProSoccer.Module1.speeed = 0
-        App.LoadTeams(App.Data("visitor.gps"), App.Data("home.gps"))
+        App.LoadTeams(App.Data(visitorFile), App.Data("home.gps"))
         App.Intro.vcontrol.SelectedIndex = If(visitorCpu, 1, 0)
         App.Intro.hcontrol.SelectedIndex = If(homeCpu, 1, 0)
         App.Intro.Button3.PerformClick()

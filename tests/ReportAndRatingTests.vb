@@ -25,6 +25,33 @@ Public Class ReportAndRatingTests
     End Sub
 
     <Fact>
+    Public Sub SaveStatsWritesTheWholeReportWithAnUnfilledBenchSlot()
+        Dim report = Path.Combine(Path.GetTempPath(), "report-" & Guid.NewGuid().ToString("N") & ".txt")
+        App.Run(Sub()
+                    Dim game = Match.Start(True, True, "unfilled.gps")
+                    ' Should the report stop partway, its error message is closed so that the test ends.
+                    Dim errorBox As New Windows.Forms.Timer With {.Interval = 2000}
+                    AddHandler errorBox.Tick, Sub()
+                                                  errorBox.Stop()
+                                                  App.AnswerNextDialog()
+                                              End Sub
+                    Try
+                        App.AnswerNextDialog(report)
+                        errorBox.Start()
+                        game.Button5.PerformClick()
+                        errorBox.Stop()
+                    Finally
+                        Match.Leave(game)
+                    End Try
+                End Sub)
+        Dim text = File.ReadAllText(report)
+        Assert.Contains("Ray Backup (GK)", text)
+        Assert.Contains("Sam Reserve (GK)", text)
+        Assert.Contains("    MATCH SUMMARY", text)
+        File.Delete(report)
+    End Sub
+
+    <Fact>
     Public Sub DefenceIsRatedFromTheLettersOfTheSite()
         App.Run(Sub()
                     Dim game = Match.Start(False, False)

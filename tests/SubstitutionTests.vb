@@ -23,6 +23,23 @@ Public Class SubstitutionTests
     End Sub
 
     <Fact>
+    Public Sub CpuSidePassesOverAnUnfilledBenchSlot()
+        App.Run(Sub()
+                    ' The M-D rated 3 that would come on for a DEF has no name in this file.
+                    Dim game = Match.Start(True, False, "unfilled.gps")
+                    Try
+                        game.Visitorstarters.Item(1, 1).Value = "-Bert Hold"
+                        game.Visitorstarters.Item(3, 1).Value = "-" & game.Visitorstarters.Item(3, 1).Value
+                        game.NEXTBUTTON.Enabled = False
+                        game.vautosub()
+                        Assert.Equal("Lars Sub", game.Visitorstarters.Item(1, 1).Value)
+                    Finally
+                        Match.Leave(game)
+                    End Try
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CpuSideLeavesSentOffAndUninjuredStartersAlone()
         App.Run(Sub()
                     Dim game = Match.Start(False, True)
