@@ -16,14 +16,6 @@ Public Class MatchTests
                 End Sub)
     End Sub
 
-    ''' <summary>Every play roll comes up 2; other rolls stay random.</summary>
-    Private Class RollOfTwo
-        Inherits Random
-        Public Overrides Function [Next](minValue As Integer, maxValue As Integer) As Integer
-            Return If(minValue = 1 And maxValue = 101, 2, MyBase.Next(minValue, maxValue))
-        End Function
-    End Class
-
     <Fact>
     Public Sub APlayRollOfTwoNamesItsOwnAttackerAndDefender()
         App.Run(Sub()
@@ -34,7 +26,7 @@ Public Class MatchTests
                         GoalProSoccer.Module1.defender = "9"
                         GoalProSoccer.Module1.zone = 6
                         GoalProSoccer.Module1.vpossession = True
-                        GoalProSoccer.Module1.Dice = New RollOfTwo()
+                        GoalProSoccer.Module1.Dice = New FixedRoll(2)
                         game.FACAction()
                         Assert.Equal("11", GoalProSoccer.Module1.attacker)
                         Assert.Equal("3", GoalProSoccer.Module1.defender)
@@ -99,14 +91,6 @@ End Class
 
 Public Class ShootoutTests
 
-    ''' <summary>Every shootout kick scores; other rolls stay random.</summary>
-    Private Class ScoringDice
-        Inherits Random
-        Public Overrides Function [Next](minValue As Integer, maxValue As Integer) As Integer
-            Return If(minValue = 1 And maxValue = 101, 50, MyBase.Next(minValue, maxValue))
-        End Function
-    End Class
-
     <Fact>
     Public Sub ShootoutLevelAfterElevenKicksEachGoesOnWithTheFirstTakersAgain()
         App.Run(Sub()
@@ -118,7 +102,8 @@ Public Class ShootoutTests
                                                            GoalProSoccer.Module1.hscore = GoalProSoccer.Module1.vscore
                                                            Return False
                                                        End If
-                                                       GoalProSoccer.Module1.Dice = New ScoringDice()
+                                                       ' Every shootout kick scores.
+                                                       GoalProSoccer.Module1.Dice = New FixedRoll(50)
                                                        Return GoalProSoccer.Module1.pkround > 24
                                                    End Function)
                         Assert.Equal("PK", game.time.Text)
@@ -133,4 +118,16 @@ Public Class ShootoutTests
                     End Try
                 End Sub)
     End Sub
+End Class
+
+''' <summary>Every roll from 1 to 100 comes up as the given number; other rolls stay random.</summary>
+Friend Class FixedRoll
+    Inherits Random
+    Private ReadOnly roll As Integer
+    Public Sub New(roll As Integer)
+        Me.roll = roll
+    End Sub
+    Public Overrides Function [Next](minValue As Integer, maxValue As Integer) As Integer
+        Return If(minValue = 1 And maxValue = 101, roll, MyBase.Next(minValue, maxValue))
+    End Function
 End Class
